@@ -1,0 +1,55 @@
+Partial Public Class XTypingTest_Form3
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
+        cancel_work()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs)
+        load_result()
+    End Sub
+
+    Private Sub pause_timer_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        ' LinkLabel1 is visible only while the timer runs.
+        If pause_timer.Checked = False Then
+            Timer2.Enabled = True
+            Label2.Text = "Time "
+            LinkLabel1.Visible = True
+        Else
+            Timer2.Enabled = False
+            Label2.Text = "Time (paused)"
+            LinkLabel1.Visible = False
+        End If
+    End Sub
+
+    Private Sub RichTextBox2_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        If global_language_type = "inscript" Then
+            InputLanguage.CurrentInputLanguage = hindiInput
+        ElseIf global_language_type = "raavi" Then
+            InputLanguage.CurrentInputLanguage = punjabiInput
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Unlike the Enter handler, this also switches to English for the gail, english, kruti and
+    ''' asees layouts. Any other layout value leaves the input language unchanged.
+    ''' </summary>
+    Private Sub RichTextBox2_GotFocus(ByVal sender As Object, ByVal e As EventArgs)
+        If global_language_type = "inscript" Then
+            InputLanguage.CurrentInputLanguage = hindiInput
+        ElseIf global_language_type = "raavi" Then
+            InputLanguage.CurrentInputLanguage = punjabiInput
+        ElseIf global_language_type = "gail" Or global_language_type = "english" Or global_language_type = "kruti" Or global_language_type = "asees" Then
+            InputLanguage.CurrentInputLanguage = EnglishInput
+        End If
+    End Sub
+
+    Private Sub RichTextBox2_KeyDown1(ByVal sender As Object, ByVal e As KeyEventArgs)
+        ' Every key that goes down is counted, including keys that type no character.
+        count_total_key_press += 1
+        ' The count labels refresh only on a key press, showing count_right and count_wrong as
+        ' they stand at that moment.
+        Me.count_right_words.Text = CStr(count_right)
+        Me.count_mistakes.Text = CStr(count_wrong)
+    End Sub
+End Class
