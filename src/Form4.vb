@@ -3,8 +3,8 @@ Public Class Form4
     ''' frm3 is created with the form, so FormClosing can read frm3.Timer2 before any lesson has
     ''' been run.
     ''' </summary>
-    Dim frm3 As New Form3
-    Dim frm2 As New Form2
+    Dim frm3 As New XTypingTest_Form3
+    Dim frm2 As New Candidate_and_belt_number
     Dim cmycustomcolors As Color
     Public tabcontrol1 As New System.Windows.Forms.TabControl
     Dim cpx As New Panel
@@ -45,7 +45,6 @@ Public Class Form4
         LoadKeyboardLayout(sKLID, 2)
         Dim myculture As New Globalization.CultureInfo("en-US")
         InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
-        Dispose()
         close_database()
         Application.Exit()
     End Sub
@@ -196,7 +195,7 @@ Public Class Form4
     End Sub
     Sub load_user_login_window()
         hide_main_form_contorls()
-        frm2 = New Form2
+        frm2 = New Candidate_and_belt_number
         dadpanel1.Dock = DockStyle.Fill
         dadpanel1.Visible = True
         dadpanel1.Size = New System.Drawing.Size(Me.Width, Me.Height)
@@ -309,7 +308,7 @@ Public Class Form4
         Dim m_lab As Label = DirectCast(sender, Label)
         global_lesson_id = CInt(m_lab.Tag)
         hide_main_form_contorls()
-        frm3 = New Form3
+        frm3 = New XTypingTest_Form3
         ' The main controls are already hidden at this point, so an empty lesson leaves nothing
         ' shown.
         If load_lesson_data(global_lesson_id, global_language_type) = "" Then
@@ -365,7 +364,7 @@ Public Class Form4
         End If
         hide_main_form_contorls()
 
-        frm3 = New Form3
+        frm3 = New XTypingTest_Form3
         ' An empty lesson opens no exam form.
         If load_lesson_data(global_lesson_id, global_language_type) = "" Then
         Else
@@ -395,7 +394,7 @@ Public Class Form4
         End If
         hide_main_form_contorls()
 
-        frm3 = New Form3
+        frm3 = New XTypingTest_Form3
         If load_lesson_data(global_lesson_id, global_language_type) = "" Then
         Else
             dadpanel1.Dock = DockStyle.Fill
@@ -586,7 +585,7 @@ Public Class Form4
 
 
     ''' <summary>
-    ''' The first installed layout whose name contains "Punjabi" wins. If there is none, the pa-IN
+    ''' The first installed layout whose name contains "Punjabi" wins. If there is none, the pa
     ''' default stays active.
     ''' </summary>
     Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton4.CheckedChanged
@@ -596,7 +595,7 @@ Public Class Form4
             Dim sKLID As String
             sKLID = "00000446"
             LoadKeyboardLayout(sKLID, 2)
-            Dim myculture As New Globalization.CultureInfo("pa-IN")
+            Dim myculture As New Globalization.CultureInfo("pa")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
             For x As Integer = 0 To TotalInLang - 1
                 If (InputLanguage.InstalledInputLanguages(x).LayoutName.Contains("Punjabi")) Then

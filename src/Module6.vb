@@ -1626,4 +1626,51 @@ Module Module6
         Return str
 
     End Function
+    ''' <summary>
+    ''' Opens the lesson database, lessons.mdb in the current folder, for the whole run.
+    ''' </summary>
+    Public Sub connect_database()
+        conn = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=lessons.mdb")
+        conn.Open()
+    End Sub
+    Public Sub close_database()
+        conn.Close()
+    End Sub
+    ''' <summary>
+    ''' Returns the text of lesson lesson_id of lesson_type, or "" when there is no such lesson.
+    ''' </summary>
+    Public Function load_lesson_data(ByVal lesson_id As Integer, ByVal lesson_type As String) As String
+        Dim value As Object = lesson_value("SELECT lesson_data FROM lessons WHERE lesson_id = ? AND lesson_type = ?", lesson_id, lesson_type)
+        If value Is Nothing OrElse IsDBNull(value) Then Return ""
+        Return value.ToString
+    End Function
+    ''' <summary>
+    ''' Returns the time of the lesson in minutes, or 0 when there is no such lesson.
+    ''' </summary>
+    Public Function load_lesson_time(ByVal lesson_id As Integer, ByVal lesson_type As String) As Integer
+        Dim value As Object = lesson_value("SELECT lesson_time FROM lessons WHERE lesson_id = ? AND lesson_type = ?", lesson_id, lesson_type)
+        If value Is Nothing OrElse IsDBNull(value) Then Return 0
+        Return CInt(value)
+    End Function
+    Function lesson_value(ByVal sql As String, ByVal lesson_id As Integer, ByVal lesson_type As String) As Object
+        cmd = New System.Data.OleDb.OleDbCommand(sql, conn)
+        cmd.Parameters.AddWithValue("lesson_id", lesson_id)
+        cmd.Parameters.AddWithValue("lesson_type", lesson_type)
+        Return cmd.ExecuteScalar()
+    End Function
+    ''' <summary>
+    ''' Writes the text and time (minutes) of a lesson, adding the lesson when it is not there yet.
+    ''' </summary>
+    Public Sub save_lesson_data(ByVal lesson_id As Integer, ByVal lesson_type As String, ByVal lesson_data As String, ByVal lesson_time As Integer)
+        cmd = New System.Data.OleDb.OleDbCommand("UPDATE lessons SET lesson_data = ?, lesson_time = ? WHERE lesson_id = ? AND lesson_type = ?", conn)
+        cmd.Parameters.AddWithValue("lesson_data", lesson_data)
+        cmd.Parameters.AddWithValue("lesson_time", lesson_time)
+        cmd.Parameters.AddWithValue("lesson_id", lesson_id)
+        cmd.Parameters.AddWithValue("lesson_type", lesson_type)
+        If cmd.ExecuteNonQuery() = 0 Then
+            ' The values are already bound in this order.
+            cmd.CommandText = "INSERT INTO lessons (lesson_data, lesson_time, lesson_id, lesson_type) VALUES (?, ?, ?, ?)"
+            cmd.ExecuteNonQuery()
+        End If
+    End Sub
 End Module

@@ -175,7 +175,7 @@ Partial Public Class XTypingTest_Form3
                 ElseIf correct_length >= i1 + 2 AndAlso total_box1_words(p) = total_box2_words(i1 + 1) Then
 
                     If global_exam_style = "exam1" Then
-                        show_passage = show_passage + total_box2_words(i1 + 1)
+                        show_passage = show_passage + " " + total_box2_words(i1 + 1)
                     Else
                         show_passage = show_passage + " " + "+" + total_box2_words(i1) + " " + total_box2_words(i1 + 1)
                     End If
@@ -191,7 +191,7 @@ Partial Public Class XTypingTest_Form3
 
                 ElseIf total_words >= p + 2 AndAlso total_box1_words(p + 1) = total_box2_words(i1) Then
                     If global_exam_style = "exam1" Then
-                        show_passage = show_passage + total_box2_words(i1)
+                        show_passage = show_passage + " " + total_box2_words(i1)
                     Else
                         show_passage = show_passage + " " + "-" + total_box1_words(p) + " " + total_box2_words(i1)
                     End If
@@ -495,7 +495,7 @@ Partial Public Class XTypingTest_Form3
         End If
     End Sub
 
-    Private Sub Next_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Next_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Next_button.Click
 
         ' "END" ends the test early with the key counts taken so far. load_result then relabels
         ' the button "Ok".
@@ -517,8 +517,8 @@ Partial Public Class XTypingTest_Form3
     Public Sub cancel_work()
 
         ' Form4's controls are restored before this form is disposed.
-        XTypingTest_Form4.show_main_form_contorls()
-        XTypingTest_Form4.dadpanel1.Visible = False
+        Form4.show_main_form_contorls()
+        Form4.dadpanel1.Visible = False
         Me.Dispose()
 
     End Sub

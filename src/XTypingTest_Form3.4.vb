@@ -11,7 +11,7 @@ Partial Public Class XTypingTest_Form3
     ''' Handles every key typed into RichTextBox2. Each layout branch may rewrite the typed text or
     ''' cancel the key, and the shared part then scores a word whenever a space closes it.
     ''' </summary>
-    Private Sub RichTextBox2_KeyPress1(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub RichTextBox2_KeyPress1(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles RichTextBox2.KeyPress
 
         Dim special_char As Boolean = False
         Dim top_char As Boolean = False
@@ -341,9 +341,9 @@ Partial Public Class XTypingTest_Form3
                 RichTextBox2.Select(RichTextBox2.Text.Length, 0)
                 ' 102 is "f", which already wrote a standalone "ि". It is taken off and written
                 ' again after the consonant typed now.
-                If remember_last_key = 102 And last_key_check_remove(e.KeyChar) = True Then
+                If remember_last_key = 102 And last_key_check_remove(AscW(e.KeyChar)) = True Then
                     RichTextBox2.Text = RichTextBox2.Text.Substring(0, RichTextBox2.Text.Length - 1)
-                    RichTextBox2.Text = RichTextBox2.Text + unicode_conversion(e.KeyChar) + "ि"
+                    RichTextBox2.Text = RichTextBox2.Text + unicode_conversion(AscW(e.KeyChar)) + "ि"
                     RichTextBox2.Select(RichTextBox2.Text.Length, 0)
                     e.Handled = True
                 ElseIf second_last_remember_key = 102 And last_key_check_remove(remember_last_key) = True And e.KeyChar <> "k"c Then
@@ -351,7 +351,7 @@ Partial Public Class XTypingTest_Form3
                     ' "ि" after it.
                     RichTextBox2.Text = RichTextBox2.Text.Substring(0, RichTextBox2.Text.Length - 4)
                     RichTextBox2.Text = RichTextBox2.Text + unicode_conversion(remember_last_key)
-                    RichTextBox2.Text = RichTextBox2.Text + unicode_conversion(e.KeyChar) + "ि"
+                    RichTextBox2.Text = RichTextBox2.Text + unicode_conversion(AscW(e.KeyChar)) + "ि"
                     RichTextBox2.Select(RichTextBox2.Text.Length, 0)
                     e.Handled = True
                 ElseIf second_last_remember_key = 102 And last_key_check_remove(remember_last_key) = True And e.KeyChar = "k"c Then
@@ -369,9 +369,9 @@ Partial Public Class XTypingTest_Form3
                     RichTextBox2.Select(RichTextBox2.Text.Length, 0)
                     RichTextBox2.Text = RichTextBox2.Text + " "
                     e.Handled = True
-                ElseIf remember_last_key = 102 And last_key_check_remove(e.KeyChar) = False Then
+                ElseIf remember_last_key = 102 And last_key_check_remove(AscW(e.KeyChar)) = False Then
                     RichTextBox2.Text = RichTextBox2.Text.Substring(0, RichTextBox2.Text.Length - 1)
-                    RichTextBox2.Text = RichTextBox2.Text + unicode_conversion(e.KeyChar) + "ि"
+                    RichTextBox2.Text = RichTextBox2.Text + unicode_conversion(AscW(e.KeyChar)) + "ि"
                     RichTextBox2.Select(RichTextBox2.Text.Length, 0)
                     e.Handled = True
                 ElseIf e.KeyChar = "f"c Then
@@ -384,7 +384,7 @@ Partial Public Class XTypingTest_Form3
                     RichTextBox2.Select(RichTextBox2.Text.Length, 0)
                     e.Handled = True
                 Else
-                    RichTextBox2.Text = RichTextBox2.Text + unicode_conversion(e.KeyChar)
+                    RichTextBox2.Text = RichTextBox2.Text + unicode_conversion(AscW(e.KeyChar))
                     RichTextBox2.Select(RichTextBox2.Text.Length, 0)
                     e.Handled = True
                 End If
@@ -469,7 +469,9 @@ Partial Public Class XTypingTest_Form3
                 postition_of_end_space = str_two.IndexOf(" ", start_point)
 
                 words_size = postition_of_end_space - start_point
-                RichTextBox1.Select(start_point, words_size)
+                ' After the last word there is no next word to mark, and Mono refuses a negative
+                ' length.
+                If words_size >= 0 Then RichTextBox1.Select(start_point, words_size)
                 If global_exam_style = "exam1" Then
                     RichTextBox1.SelectionColor = Color.Red
                     RichTextBox1.SelectionBackColor = Color.DeepSkyBlue
@@ -571,7 +573,7 @@ Partial Public Class XTypingTest_Form3
     ''' <summary>
     ''' Text rewritten in code moves the caret, so after every key it is put back at the end.
     ''' </summary>
-    Private Sub RichTextBox2_KeyUp1(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub RichTextBox2_KeyUp1(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox2.KeyUp
         RichTextBox2.SelectionStart = RichTextBox2.Text.Length
         RichTextBox2.SelectionLength = 0
     End Sub
@@ -579,12 +581,12 @@ Partial Public Class XTypingTest_Form3
     ''' <summary>
     ''' Focus is taken back at once, so keys always land in the typing box.
     ''' </summary>
-    Private Sub RichTextBox2_LostFocus1(sender As Object, e As System.EventArgs)
+    Private Sub RichTextBox2_LostFocus1(sender As Object, e As System.EventArgs) Handles RichTextBox2.LostFocus
         RichTextBox2.Select()
         RichTextBox2.Focus()
     End Sub
 
-    Private Sub RichTextBox2_MultilineChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub RichTextBox2_MultilineChanged(sender As System.Object, e As System.EventArgs) Handles RichTextBox2.MultilineChanged
 
     End Sub
 End Class

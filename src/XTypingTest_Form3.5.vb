@@ -1,30 +1,30 @@
 Partial Public Class XTypingTest_Form3
     Inherits System.Windows.Forms.Form
 
-    Private Sub RichTextBox2_TextChanged_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RichTextBox2_TextChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox2.TextChanged
         Type_text_panel.Visible = False
         If (Type_text_panel.Visible = False) Then
             Timer2.Enabled = True
         End If
     End Sub
 
-    Private Sub RichTextBox2_VScroll(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RichTextBox2_VScroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox2.VScroll
         scroll_bar_on = True
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         load_result()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' Stopping both timers first keeps a Tick from running against the form once it is closed
         ' and disposed.
         Timer1.Enabled = False
         Timer2.Enabled = False
         Me.Close()
         Me.Dispose()
-        XTypingTest_Form4.show_main_form_contorls()
+        Form4.show_main_form_contorls()
     End Sub
   
     ''' <summary>
