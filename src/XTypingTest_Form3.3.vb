@@ -47,8 +47,6 @@ Partial Public Class XTypingTest_Form3
     Private Sub RichTextBox2_KeyDown1(ByVal sender As Object, ByVal e As KeyEventArgs) Handles RichTextBox2.KeyDown
         ' Every key that goes down is counted, including keys that type no character.
         count_total_key_press += 1
-        ' Mono's box deletes on the key going down, before KeyPress can refuse backspace in exam2.
-        If e.KeyCode = Keys.Back And global_exam_style = "exam2" Then e.Handled = True
         ' The count labels refresh only on a key press, showing count_right and count_wrong as
         ' they stand at that moment.
         Me.count_right_words.Text = CStr(count_right)
