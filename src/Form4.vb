@@ -128,7 +128,7 @@ Public Class Form4
     ''' </summary>
     Sub tab_tick(sender As Object, e As EventArgs)
         Dim go_to As Label = CType(sender, Label)
-        For a = 0 To 3
+        For a = 1 To 4
             If go_to.Tag = a Then
                 tabcontrol1.SelectedIndex = a - 1
             End If
@@ -173,14 +173,14 @@ Public Class Form4
         If l.Tag Mod 2 = 0 Then
             If tabcontrol1.SelectedIndex > 0 Then
                 tabcontrol1.SelectedIndex = tabcontrol1.SelectedIndex - 1
-                Select_First_Panel_Next_lesson(tabcontrol1.SelectedIndex - 1)
+                Select_First_Panel_Next_lesson(tabcontrol1.SelectedIndex)
             Else
                 tabcontrol1.SelectedIndex = 0
                 Select_First_Panel_Next_lesson(tabcontrol1.SelectedIndex)
             End If
         Else
             tabcontrol1.SelectedIndex = tabcontrol1.SelectedIndex + 1
-            Select_First_Panel_Next_lesson(tabcontrol1.SelectedIndex + 1)
+            Select_First_Panel_Next_lesson(tabcontrol1.SelectedIndex)
         End If
     End Sub
     Sub active_course()
@@ -309,9 +309,9 @@ Public Class Form4
         global_lesson_id = CInt(m_lab.Tag)
         hide_main_form_contorls()
         frm3 = New XTypingTest_Form3
-        ' The main controls are already hidden at this point, so an empty lesson leaves nothing
-        ' shown.
+        ' The main controls are already hidden at this point, so an empty lesson shows them again.
         If load_lesson_data(global_lesson_id, global_language_type) = "" Then
+            show_main_form_contorls()
         Else
             dadpanel1.Dock = DockStyle.Fill
             dadpanel1.Visible = True
@@ -689,8 +689,8 @@ Public Class Form4
 
 
     ''' <summary>
-    ''' RowIndex + 1 is used as the lesson id. This holds only while rows stay in the order they
-    ''' were added, lesson 1 first. RowIndex is -1 for a header click, and that case is ignored.
+    ''' The Tag of the clicked button cell is used as the lesson id, so a sorted grid opens the
+    ''' lesson shown in the row. RowIndex is -1 for a header click, and that case is ignored.
     ''' This one handler serves both the Edit column (4) and the Run column (5).
     ''' </summary>
     Private Sub dgv_edit_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
@@ -699,9 +699,9 @@ Public Class Form4
         aColumnIndex = Integer.Parse(e.ColumnIndex.ToString())
         If aRowIndex >= 0 Then
             If aColumnIndex = 4 Then
-                practise_lesson_edit_datagridview(aRowIndex + 1)
+                practise_lesson_edit_datagridview(dgv.Rows(aRowIndex).Cells(4).Tag)
             ElseIf aColumnIndex = 5 Then
-                practise_lesson_run_datagridview(aRowIndex + 1)
+                practise_lesson_run_datagridview(dgv.Rows(aRowIndex).Cells(5).Tag)
             End If
         End If
     End Sub

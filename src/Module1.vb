@@ -2,7 +2,7 @@ Imports System.Text.RegularExpressions
 
 Module Module1
 
-    Public Declare Function LoadKeyboardLayout Lib "user32" Alias "LoadKeyboardLayoutA" (ByVal pwszKLID As String, ByVal flags As Long) As Long
+    Public Declare Function LoadKeyboardLayout Lib "user32" Alias "LoadKeyboardLayoutA" (ByVal pwszKLID As String, ByVal flags As Integer) As Long
 
     Public Const HKL_PREV = 0
     Public Const HKL_NEXT = 1
@@ -18,7 +18,7 @@ Module Module1
     ''' this is reference for me for coding this keyboard
     ''' </summary>
 
-    Public asc_arr() As Integer = {+96, +49, +50, +51, +52, +53, +54, +55, +56, +57, +48, +45, +43, +0, +0, +113, +119, +101, +114, +116, +121, +117, +105, +111, +112, +91, +93, +92, +0, +97, +115, +100, +102, +103, +104, +106, +107, +108, +59, +39, +0, +0, +122, +120, +99, +118, +98, +110, +109, +46, +47, +109, +0, +0, +126, +33, +64, +35, +36, +37, +94, +38, +42, +40, +41, +95, +43, +0, +0, +81, +87, +69, +82, +84, +89, +85, +73, +79, +280, +123, +125, +124, +0, +65, +83, +68, +78, +71, +72, +74, +75, +76, +58, +34, +0, +0, +90, +88, +67, +86, +66, +78, +77, +60, +62, +63, +32}
+    Public asc_arr() As Integer = {+96, +49, +50, +51, +52, +53, +54, +55, +56, +57, +48, +45, +61, +0, +0, +113, +119, +101, +114, +116, +121, +117, +105, +111, +112, +91, +93, +92, +0, +97, +115, +100, +102, +103, +104, +106, +107, +108, +59, +39, +0, +0, +122, +120, +99, +118, +98, +110, +109, +44, +46, +47, +0, +0, +126, +33, +64, +35, +36, +37, +94, +38, +42, +40, +41, +95, +43, +0, +0, +81, +87, +69, +82, +84, +89, +85, +73, +79, +80, +123, +125, +124, +0, +65, +83, +68, +70, +71, +72, +74, +75, +76, +58, +34, +0, +0, +90, +88, +67, +86, +66, +78, +77, +60, +62, +63, +32}
     'x sign = 126
 
     Public Sub Centerimage(ByVal formx As Form, ByVal imagepic As PictureBox)
@@ -105,9 +105,8 @@ Module Module1
     Public Function ArrayWordLength(ByVal value As String) As Array
         ' Separate on spaces and write results.
         Dim words() As String = value.Split(New Char() {" "c})
-        ' A VB array bound is the last index, so this array has one more slot than there are words
-        ' and that last slot stays 0.
-        Dim lengths(words.Length) As Integer
+        ' A VB array bound is the last index, so this array has one slot for each word.
+        Dim lengths(words.Length - 1) As Integer
         Dim i As Integer
         For i = 0 To words.Length - 1
             lengths(i) = words(i).Length

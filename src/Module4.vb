@@ -212,10 +212,16 @@ Module Module4
             ' buffer is large enough.
             ReDim plainTextBytes(cipherTextBytes.Length)
 
+            ' A read may return fewer bytes than asked for, so reading goes on until the stream
+            ' gives no more.
             Dim decryptedByteCount As Integer
-            decryptedByteCount = cryptoStream.Read(plainTextBytes, _
-                                    0, _
-                                    plainTextBytes.Length)
+            Dim readByteCount As Integer
+            Do
+                readByteCount = cryptoStream.Read(plainTextBytes, _
+                                    decryptedByteCount, _
+                                    plainTextBytes.Length - decryptedByteCount)
+                decryptedByteCount = decryptedByteCount + readByteCount
+            Loop While readByteCount > 0
             memoryStream.Close()
             cryptoStream.Close()
 

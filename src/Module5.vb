@@ -2,10 +2,10 @@ Imports System.Runtime.InteropServices
 Imports System.Resources
 Module Module5
     ''' <summary>
-    ''' Indexed by character code, so codes above 3000 throw, while Devanagari code points (2304 to
-    ''' 2431) fit. Entries never assigned read as 0.
+    ''' Indexed by character code. Devanagari code points (2304 to 2431) and the zero width joiner
+    ''' (8205) that ends a half form fit. Entries never assigned read as 0.
     ''' </summary>
-    Public unicode_array(3000) As Integer
+    Public unicode_array(10000) As Integer
     Public raavi_unicode_array(10000) As Integer
     ''' <summary>
     ''' Indexed by ASCII code, giving a character code. Unassigned entries read as 0.
@@ -259,7 +259,7 @@ Module Module5
         ascii_array(97) = 2306
         ascii_array(115) = 2375
         ascii_array(100) = 2325
-
+        ascii_array(102) = 2367
         ascii_array(103) = 2361
         ascii_array(104) = 2368
         ascii_array(106) = 2352
@@ -469,7 +469,7 @@ Module Module5
         'esc key
         stru_key_asc(27).asc_lower = 27
         stru_key_asc(27).asc_upper = 27
-        stru_key_asc(32).finger_touch = 8
+        stru_key_asc(27).finger_touch = 8
 
 
         ' arr maps an ASCII code to a key position. Rows start at 1, 16, 30 and 43, and the
@@ -521,10 +521,9 @@ Module Module5
         arr(98) = 47
         arr(110) = 48
         arr(109) = 49
-        arr(46) = 50
-        arr(47) = 51
-        ' Index 109 is also assigned above; this later value, 52, is the one read.
-        arr(109) = 52
+        arr(44) = 50
+        arr(46) = 51
+        arr(47) = 52
 
         ' Both the unshifted and the shifted ASCII code lead to the same key code, for example 96
         ' and 126 both give 192. Codes not listed give 0.

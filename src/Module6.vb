@@ -1202,7 +1202,7 @@ Module Module6
         ' c is the index of the last code point a sequence match consumed. It stays 0 when nothing
         ' matches, so the single-code branches below read the first code point.
         c = 0
-        If big.Length - 1 >= 5 Then
+        If big.Length - 1 >= 4 Then
 
             If ((AscW(big.Substring(c, 1)) = 2325) And (AscW(big.Substring(c + 1, 1)) = 2381) And (AscW(big.Substring(c + 2, 1)) = 2359) And (AscW(big.Substring(c + 3, 1)) = 2381) And (AscW(big.Substring(c + 4, 1)) = 8205)) Then
                 c = c + 4
@@ -1220,7 +1220,8 @@ Module Module6
 
             If ((AscW(big.Substring(c, 1)) = 2325) And (AscW(big.Substring(c + 1, 1)) = 2381) And (AscW(big.Substring(c + 2, 1)) = 2359)) Then
                 c = c + 2
-                str = 3 & "-" & 1
+                ' Without the trailing virama and joiner, bigbang writes two keys, { then k.
+                str = 3 & "-" & 2
                 str_3 = True
             End If
 
@@ -1498,7 +1499,7 @@ Module Module6
 
             If ((AscW(big.Substring(0, 1)) = 2325) And (AscW(big.Substring(1, 1)) = 2381) And (AscW(big.Substring(2, 1)) = 2359) And (AscW(big.Substring(3, 1)) = 2381) And (AscW(big.Substring(4, 1)) = 8205)) Then
                 j = j + 5
-                str = str & "[" & "-" & j
+                str = str & "{" & "-" & j
                 tw = True
 
             End If
@@ -1521,7 +1522,7 @@ Module Module6
                 tw = True
             ElseIf ((AscW(big.Substring(0, 1)) = 2343) And (AscW(big.Substring(1, 1)) = 2381) And (AscW(big.Substring(2, 1)) = 8205)) Then
                 j = j + 3
-                str = str & "*" & "-" & j
+                str = str & "/" & "-" & j
                 tw = True
             ElseIf ((AscW(big.Substring(0, 1)) = 2342) And (AscW(big.Substring(1, 1)) = 2381) And (AscW(big.Substring(2, 1)) = 2351)) Then
                 j = j + 3

@@ -147,11 +147,13 @@ foundd:
         For i = 0 To str1.Length - 1
             ' A space in str1 counts as one match. i then skips past it, and j moves to the first
             ' character after the next space in str2, so the scan restarts at the start of the
-            ' next word.
+            ' next word. A space at the end of str1, or with no word of str2 left after it, ends
+            ' the scan.
             If str1(i) = " " Then
                 i = i + 1
                 j = str2.IndexOf(" "c, j) + 1
                 count = count + 1
+                If i = str1.Length Or j = 0 Then Exit For
             End If
             ' Looks for str1(i) only within the current word of str2. Characters skipped over are
             ' never compared again.

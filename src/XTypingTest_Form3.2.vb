@@ -57,8 +57,9 @@ Partial Public Class XTypingTest_Form3
 
         Dim total_count_from_stglobal As Integer
         ' Elapsed time is the given time less form_time. With time_given_seconds 600 and form_time
-        ' 150 this is 450 s, shown as 7:30.
-        Dim time_spent As System.TimeSpan = System.TimeSpan.FromSeconds(time_given_seconds - form_time)
+        ' 150 this is 450 s, shown as 7:30. A test ended within its first second counts one second,
+        ' so the speeds below never divide by zero.
+        Dim time_spent As System.TimeSpan = System.TimeSpan.FromSeconds(Math.Max(time_given_seconds - form_time, 1))
         Dim correct_without_panelty_net_count As Integer
 
         Dim length_stglobal As Integer
@@ -272,23 +273,22 @@ Partial Public Class XTypingTest_Form3
             End If
 
             correct_without_panelty_net_count = gross_strokes - net_error_hits
-            ' The divisor is elapsed minutes as a fraction: 7:30 gives 7.5. With 1500 strokes and
-            ' 30 net error hits, this gives 1470 * 60 / 7.5 = 11760, and the next line gives 39.2.
-            ' At zero elapsed time the divisor is 0, and the Convert.ToInt32 calls below throw
-            ' OverflowException on the infinite or NaN result.
-            gross_wpm = (correct_without_panelty_net_count * 60) / (time_spent.Minutes + time_spent.Seconds / 60)
-            net_wpm = correct_without_panelty_net_count / 5 / (time_spent.Minutes + time_spent.Seconds / 60)
+            ' The divisor is elapsed minutes as a fraction: 7:30 gives 7.5, and 1:00:30 gives 60.5.
+            ' With 1500 strokes and 30 net error hits, this gives 1470 * 60 / 7.5 = 11760, and the
+            ' next line gives 39.2.
+            gross_wpm = (correct_without_panelty_net_count * 60) / time_spent.TotalMinutes
+            net_wpm = correct_without_panelty_net_count / 5 / time_spent.TotalMinutes
 
             GS_NS.Text = System.Convert.ToInt32(gross_strokes) & ", " & System.Convert.ToInt32(net_strokes)
-            Gspeedwpm.Text = System.Convert.ToInt32(gross_strokes / 5 / (time_spent.Minutes + time_spent.Seconds / 60))
+            Gspeedwpm.Text = System.Convert.ToInt32(gross_strokes / 5 / time_spent.TotalMinutes)
 
 
             fullmistakes_panelties.Text = press_extra & ", " & panelty_strokes
 
             gross_error.Text = full_mistakes & ", " & gross_error_hits
-            netspeeddph.Text = System.Convert.ToInt32((net_strokes * 60) / (time_spent.Minutes + time_spent.Seconds / 60))
+            netspeeddph.Text = System.Convert.ToInt32((net_strokes * 60) / time_spent.TotalMinutes)
 
-            netspeedwpm.Text = System.Convert.ToInt32(net_strokes / 5 / (time_spent.Minutes + time_spent.Seconds / 60))
+            netspeedwpm.Text = System.Convert.ToInt32(net_strokes / 5 / time_spent.TotalMinutes)
 
             half_mistake.Text = half_mistakes
             ' net_strokes / gross_strokes is Double division. 1480 of 1500 gives 98.67, shown as
@@ -352,21 +352,21 @@ Partial Public Class XTypingTest_Form3
             ' Here half mistakes count at half weight, so 2 extras and 3 halves show 3.5.
             ' result2_mistakes counts them in full and shows 5.
             mistakes_only.Text = press_extra + half_mistakes / 2
-            net_speed_wpm.Text = System.Convert.ToInt32(correct_words / (time_spent.Minutes + time_spent.Seconds / 60))
+            net_speed_wpm.Text = System.Convert.ToInt32(correct_words / time_spent.TotalMinutes)
             right_typed_words.Text = correct_words
             accuracy_method2.Text = System.Convert.ToInt32(correct_words / Linq.Enumerable.Count(total_box2_words) * 100) & " %"
 
             passage.Text = show_passage
             result2_gross_strokes.Text = System.Convert.ToInt32(gross_strokes)
-            result2_gross_speed.Text = System.Convert.ToInt32(gross_strokes / 5 / (time_spent.Minutes + time_spent.Seconds / 60))
+            result2_gross_speed.Text = System.Convert.ToInt32(gross_strokes / 5 / time_spent.TotalMinutes)
             result2_error_hits.Text = System.Convert.ToInt32(full_mistakes * 5)
-            result2_net_speed.Text = System.Convert.ToInt32(net_strokes * 60 / (time_spent.Minutes + time_spent.Seconds / 60))
-            result2_net_speed_wpm.Text = System.Convert.ToInt32(net_strokes / 5 / (time_spent.Minutes + time_spent.Seconds / 60))
+            result2_net_speed.Text = System.Convert.ToInt32(net_strokes * 60 / time_spent.TotalMinutes)
+            result2_net_speed_wpm.Text = System.Convert.ToInt32(net_strokes / 5 / time_spent.TotalMinutes)
             result2_accuracy.Text = System.Convert.ToInt32(net_strokes / gross_strokes * 100) & " %"
-            result2_gross_speed_wpm.Text = System.Convert.ToInt32(gross_strokes / 5 / (time_spent.Minutes + time_spent.Seconds / 60))
+            result2_gross_speed_wpm.Text = System.Convert.ToInt32(gross_strokes / 5 / time_spent.TotalMinutes)
             result2_total_words_typed.Text = Linq.Enumerable.Count(total_box2_words)
             result2_mistakes.Text = press_extra + half_mistakes
-            result2_netspeed_wpm.Text = System.Convert.ToInt32(net_strokes / 5 / (time_spent.Minutes + time_spent.Seconds / 60))
+            result2_netspeed_wpm.Text = System.Convert.ToInt32(net_strokes / 5 / time_spent.TotalMinutes)
             result2_right_words_typed.Text = correct_words
             result2_sec2_accuracy.Text = System.Convert.ToInt32(net_strokes / gross_strokes * 100) & " %"
 

@@ -72,6 +72,7 @@ Partial Public Class XTypingTest_Form3
             If RichTextBox2.TextLength > 0 And e.KeyChar = ChrW(8) Then
                 name = RichTextBox2.Text.Substring(RichTextBox2.TextLength - 1, 1)
 
+                count_special_char = 0
                 count_100_char = 0
                 count_aaddhhaa_char = 0
                 count_top_char = 0
@@ -180,6 +181,14 @@ Partial Public Class XTypingTest_Form3
                     count_bottom_char = count_bottom_char + 1
                     Exit For
 
+                End If
+            Next
+
+            For k = 0 To third_chars.Length() - 1
+                If third_chars(k) = raavi_unicode_array(AscW(e.KeyChar)) Then
+                    third_char = True
+                    count_third_char = count_third_char + 1
+                    Exit For
                 End If
             Next
 
@@ -439,9 +448,8 @@ Partial Public Class XTypingTest_Form3
                 track_position = track_position + 1
                 Dim length_str As Integer
                 ' length_str is where the last typed word starts. For "ab cd", LastIndexOf gives
-                ' 2, so length_str is 3 and match is "cd". A result of 0 or less takes the whole
-                ' text.
-                If str1.LastIndexOf(" ") <= 0 Then
+                ' 2, so length_str is 3 and match is "cd". With no space the whole text is taken.
+                If str1.LastIndexOf(" ") < 0 Then
                     length_str = 0
                 Else
                     length_str = str1.LastIndexOf(" ") + 1
@@ -563,7 +571,7 @@ Partial Public Class XTypingTest_Form3
         End If
 
         If global_language_type = "raavi" Then
-            RichTextBox2.Select(RichTextBox1.Text.Length - 1, 0)
+            RichTextBox2.Select(RichTextBox2.Text.Length, 0)
         End If
 #End Region
 

@@ -78,6 +78,13 @@ Public Class MainWindowTests
                    editor.cancel_button.PerformClick()
                    Assert.Equal("Keep calm and type on", load_lesson_data(54, "english"))
                    Assert.Empty(main.dadpanel1.Controls.OfType(Of Form1)())
+
+                   ' Edit in the first row of a grid sorted last lesson first.
+                   main.dgv.Sort(main.dgv.Columns(0), ComponentModel.ListSortDirection.Descending)
+                   GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.dgv, {New DataGridViewCellEventArgs(4, 0)})
+                   main.dgv.Sort(main.dgv.Columns(0), ComponentModel.ListSortDirection.Ascending)
+                   Assert.Equal(55, global_lesson_id)
+                   main.dadpanel1.Controls.OfType(Of Form1)().Single().cancel_button.PerformClick()
                End Sub)
     End Sub
 

@@ -1,3 +1,5 @@
+Imports System.Reflection
+
 Public Class TypingTestTests
     Const english_passage As String = "The quick brown fox jumps over the lazy dog near the river bank every morning."
 
@@ -27,6 +29,8 @@ Public Class TypingTestTests
                    main.practise_lesson_run_datagridview(50)
                    Assert.Equal({"Not enough data", "Not enough data"}, messages)
                    Assert.Null(test_form())
+                   Assert.True(main.dgv.Visible)
+                   main.lab_lesson(New Label With {.Tag = 50}, EventArgs.Empty)
                    Assert.True(main.dgv.Visible)
                End Sub)
     End Sub
@@ -78,11 +82,34 @@ Public Class TypingTestTests
                    main.RadioButton2.Checked = True
                    save_lesson_data(53, "english", "alpha beta", 1)
                    main.practise_lesson_run_datagridview(53)
-                   type_keys("alpha ")
-                   wait(1100)
-                   type_keys("beta ")
+                   ' Ended within the first second.
+                   type_keys("alpha beta ")
                    Assert.True(test_form().TableLayoutPanel2.Visible)
                    Assert.Equal("2", test_form().result2_right_words_typed.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Speeds_count_every_minute_of_a_test_over_an_hour()
+        Ui.Run(Sub()
+                   main.RadioButton2.Checked = True
+                   main.practise_lesson_run_datagridview(1)
+                   type_keys("The quick ")
+                   time_given_seconds = time_given_seconds + 3660
+                   test_form().Button3.PerformClick()
+                   Assert.Equal("0", test_form().result2_gross_speed_wpm.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub A_word_typed_after_the_box_scrolled_is_scored()
+        Ui.Run(Sub()
+                   main.RadioButton2.Checked = True
+                   main.practise_lesson_run_datagridview(1)
+                   type_keys("The ")
+                   GetType(RichTextBox).GetMethod("OnVScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(test_form().RichTextBox2, {EventArgs.Empty})
+                   type_keys("quick brown j")
+                   Assert.Equal({"3", "0"}, {test_form().count_right_words.Text, test_form().count_mistakes.Text})
                End Sub)
     End Sub
 
@@ -124,6 +151,21 @@ Public Class TypingTestTests
     End Sub
 
     <Fact>
+    Sub Raavi_backspace_rebuilds_the_sign_counts_and_keys_go_to_the_end()
+        Ui.Run(Sub()
+                   main.RadioButton4.Checked = True
+                   save_lesson_data(55, "raavi", "ਕ੍ ਕ", 1)
+                   main.practise_lesson_run_datagridview(55)
+                   ' The sign refused at the start of a word no longer counts once the space is gone.
+                   type_keys("ਕ ੰ" & ChrW(8) & "੍")
+                   Assert.Equal("ਕ੍", test_form().RichTextBox2.Text)
+                   ' Typed text longer than the passage.
+                   type_keys("ਕਖਗ")
+                   Assert.Equal("ਕ੍ਕਖਗ", test_form().RichTextBox2.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub Scoring_marks_a_half_mistake_and_an_extra_word()
         Ui.Run(Sub()
                    main.RadioButton2.Checked = True
@@ -142,6 +184,16 @@ Public Class TypingTestTests
         Assert.Equal(0.8, Compare("quick", "quik"))
         Assert.Equal(0.0, Compare("abc", "xyz"))
         Assert.True(Double.IsNaN(Compare("", "")))
+        Assert.Equal(0.6, Compare("ab ", "ab cd"))
+        Assert.Equal(0.6, Compare("ab ab", "ab"))
         Assert.Equal(" a b c ", RemoveWhitespace(vbTab & "a " & vbCrLf & " b  c   "))
+    End Sub
+
+    <Fact>
+    Sub Conjuncts_count_and_convert_as_bigbang_writes_them()
+        Assert.Equal("5-1", small_bigbang("क्ष्" & ChrW(8205)))
+        Assert.Equal("3-2", small_bigbang("क्ष"))
+        Assert.Equal("{-5", smallbang("क्ष्" & ChrW(8205)))
+        Assert.Equal("/-3", smallbang("ध्" & ChrW(8205)))
     End Sub
 End Class
