@@ -1,7 +1,6 @@
 Imports System.Math
 Imports System.Data.OleDb
 Imports Microsoft.VisualBasic
-Imports System.Data.SqlClient
 Module Module6
     Dim conn As System.Data.OleDb.OleDbConnection
     Dim cmd As System.Data.OleDb.OleDbCommand

@@ -4,15 +4,6 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Text
 Imports System.Drawing.Printing
 Imports System.Text
-Imports WindowsApplication1.XTypingModule4
-Imports WindowsApplication1.XTypingModule9
-Imports WindowsApplication1.XTypingModule6
-Imports WindowsApplication1.XTypingModule2
-Imports WindowsApplication1.XTypingModule8
-Imports WindowsApplication1.XTypingModule7
-Imports WindowsApplication1.XTypingModule5
-Imports WindowsApplication1.XTypingModule3
-Imports WindowsApplication1.XTypingModule
 Partial Public Class XTypingTest_Form3
     Inherits System.Windows.Forms.Form
 
