@@ -7,7 +7,7 @@ Public Class Form4
     Dim frm2 As New Candidate_and_belt_number
     Dim cmycustomcolors As Color
     Public tabcontrol1 As New System.Windows.Forms.TabControl
-    Dim cpx As New Panel
+    Dim tab_buttons_panel As New Panel
     Public dgv As New DataGridView
     Dim pic_check As PictureBox
     Dim cp As Panel
@@ -126,7 +126,7 @@ Public Class Form4
     ''' <summary>
     ''' Tag holds the 1-based page number set in create_tab_buttons, and the page index is Tag - 1.
     ''' </summary>
-    Sub tab_tick(sender As Object, e As EventArgs)
+    Sub tab_click(sender As Object, e As EventArgs)
         Dim go_to As Label = CType(sender, Label)
         For a = 1 To 4
             If go_to.Tag = a Then
@@ -153,7 +153,7 @@ Public Class Form4
     ''' <summary>
     ''' An even Tag steps back one page, never below 0. An odd Tag steps forward one page.
     ''' </summary>
-    Sub doSomething(sender As Object, e As EventArgs)
+    Sub page_button_click(sender As Object, e As EventArgs)
         Dim l As Button = CType(sender, Button)
         If l.Tag Mod 2 = 0 Then
             If tabcontrol1.SelectedIndex > 0 Then
@@ -166,7 +166,7 @@ Public Class Form4
         End If
     End Sub
     ''' <summary>
-    ''' Works like doSomething, and also highlights a panel on the target page.
+    ''' Works like page_button_click, and also highlights a panel on the target page.
     ''' </summary>
     Sub picbox_click(sender As Object, e As EventArgs)
         Dim l As PictureBox = CType(sender, PictureBox)
@@ -262,17 +262,17 @@ Public Class Form4
         resize_function()
     End Sub
     Sub create_tab_buttons()
-        cpx.BackColor = Color.White
-        cpx.Location = New System.Drawing.Point(11, 100)
-        cpx.Size = New System.Drawing.Size(400, 40)
-        cpx.BringToFront()
-        cpx.BackColor = Color.Transparent
-        Me.Controls.Add(cpx)
+        tab_buttons_panel.BackColor = Color.White
+        tab_buttons_panel.Location = New System.Drawing.Point(11, 100)
+        tab_buttons_panel.Size = New System.Drawing.Size(400, 40)
+        tab_buttons_panel.BringToFront()
+        tab_buttons_panel.BackColor = Color.Transparent
+        Me.Controls.Add(tab_buttons_panel)
         Dim ct As Integer = 10
         ' ct is raised before use, so the four links sit at x = 30, 50, 70 and 90, each 20 wide.
         For x = 0 To 3
             Dim ctr As LinkLabel = New LinkLabel()
-            cpx.Controls.Add(ctr)
+            tab_buttons_panel.Controls.Add(ctr)
             ctr.Font = New Font("arial", 12)
 
             ctr.Text = x + 1
@@ -281,12 +281,12 @@ Public Class Form4
             ctr.Location = New System.Drawing.Point(ct, 10)
             ctr.Size = New System.Drawing.Size(20, 20)
 
-            AddHandler ctr.Click, AddressOf tab_tick
+            AddHandler ctr.Click, AddressOf tab_click
             AddHandler ctr.MouseHover, AddressOf tab_hover
             AddHandler ctr.MouseLeave, AddressOf tab_leave
         Next
         Me.Refresh()
-        cpx.BringToFront()
+        tab_buttons_panel.BringToFront()
     End Sub
 
     ''' <summary>
@@ -675,7 +675,7 @@ Public Class Form4
         Next
         ' These handlers are attached only here, never in refresh_datagridview. Calling this
         ' method a second time would make every cell click fire twice.
-        AddHandler dgv.CellClick, AddressOf dgv_edit_CellClick
+        AddHandler dgv.CellClick, AddressOf dgv_CellClick
         AddHandler dgv.CellClick, AddressOf dgv_run_CellClick
         Me.Controls.Add(dgv)
         dgv.Top = 90
@@ -693,7 +693,7 @@ Public Class Form4
     ''' lesson shown in the row. RowIndex is -1 for a header click, and that case is ignored.
     ''' This one handler serves both the Edit column (4) and the Run column (5).
     ''' </summary>
-    Private Sub dgv_edit_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgv_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         Dim aRowIndex, aColumnIndex As Integer
         aRowIndex = Integer.Parse(e.RowIndex.ToString())
         aColumnIndex = Integer.Parse(e.ColumnIndex.ToString())

@@ -13,17 +13,17 @@ Module Module3
     Function shuffle(ByVal stc As String) As String
         Dim new_stc As String = ""
         Dim new_shuffle = stc
-        Dim words__ As String()
-        Dim w__ As Integer()
+        Dim words As String()
+        Dim order As Integer()
 
-        words__ = new_shuffle.Split(" ")
+        words = new_shuffle.Split(" ")
 
         ' Sorting the indexes 0 to n-1 on a fresh random key for each element gives a permutation,
         ' so each word appears exactly once.
-        w__ = Enumerable.Range(0, words__.Length).OrderBy(Function(n) r.NextDouble()).ToArray()
+        order = Enumerable.Range(0, words.Length).OrderBy(Function(n) r.NextDouble()).ToArray()
 
-        For ii As Integer = 0 To w__.Length - 1
-            new_stc = new_stc + words__(w__(ii)) + " "
+        For ii As Integer = 0 To order.Length - 1
+            new_stc = new_stc + words(order(ii)) + " "
         Next
 
         Return new_stc

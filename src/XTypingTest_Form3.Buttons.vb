@@ -44,7 +44,7 @@ Partial Public Class XTypingTest_Form3
         End If
     End Sub
 
-    Private Sub RichTextBox2_KeyDown1(ByVal sender As Object, ByVal e As KeyEventArgs) Handles RichTextBox2.KeyDown
+    Private Sub RichTextBox2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles RichTextBox2.KeyDown
         ' Every key that goes down is counted, including keys that type no character.
         count_total_key_press += 1
         ' The count labels refresh only on a key press, showing count_right and count_wrong as

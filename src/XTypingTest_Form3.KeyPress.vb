@@ -11,7 +11,7 @@ Partial Public Class XTypingTest_Form3
     ''' Handles every key typed into RichTextBox2. Each layout branch may rewrite the typed text or
     ''' cancel the key, and the shared part then scores a word whenever a space closes it.
     ''' </summary>
-    Private Sub RichTextBox2_KeyPress1(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles RichTextBox2.KeyPress
+    Private Sub RichTextBox2_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles RichTextBox2.KeyPress
 
         Dim special_char As Boolean = False
         Dim top_char As Boolean = False
@@ -556,15 +556,15 @@ Partial Public Class XTypingTest_Form3
             End If
         End If
 
-        ' When the highlighted word moves to a new line of the reference, kik_line records that
-        ' line and the reference scrolls to it.
-        kik_index = RichTextBox1.SelectionStart
+        ' When the highlighted word moves to a new line of the reference, highlight_line records
+        ' that line and the reference scrolls to it.
+        highlight_index = RichTextBox1.SelectionStart
         If global_exam_style = "exam1" Then
-            If RichTextBox1.GetLineFromCharIndex(kik_index) <> kik_line Then
+            If RichTextBox1.GetLineFromCharIndex(highlight_index) <> highlight_line Then
                 RichTextBox1.SelectionLength = 0
-                kik_index = RichTextBox1.SelectionStart
-                kik_line = RichTextBox1.GetLineFromCharIndex(kik_index)
-                RichTextBox1.SelectionStart = kik_index
+                highlight_index = RichTextBox1.SelectionStart
+                highlight_line = RichTextBox1.GetLineFromCharIndex(highlight_index)
+                RichTextBox1.SelectionStart = highlight_index
 
                 RichTextBox1.ScrollToCaret()
             End If
@@ -581,7 +581,7 @@ Partial Public Class XTypingTest_Form3
     ''' <summary>
     ''' Text rewritten in code moves the caret, so after every key it is put back at the end.
     ''' </summary>
-    Private Sub RichTextBox2_KeyUp1(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox2.KeyUp
+    Private Sub RichTextBox2_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles RichTextBox2.KeyUp
         RichTextBox2.SelectionStart = RichTextBox2.Text.Length
         RichTextBox2.SelectionLength = 0
     End Sub
@@ -589,7 +589,7 @@ Partial Public Class XTypingTest_Form3
     ''' <summary>
     ''' Focus is taken back at once, so keys always land in the typing box.
     ''' </summary>
-    Private Sub RichTextBox2_LostFocus1(sender As Object, e As System.EventArgs) Handles RichTextBox2.LostFocus
+    Private Sub RichTextBox2_LostFocus(sender As Object, e As System.EventArgs) Handles RichTextBox2.LostFocus
         RichTextBox2.Select()
         RichTextBox2.Focus()
     End Sub

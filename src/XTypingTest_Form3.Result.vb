@@ -22,14 +22,14 @@ Partial Public Class XTypingTest_Form3
 
         Dim correct_words As Integer
 
-        Dim box2 As String
-        Dim correct_length As Integer
+        Dim passage_text As String
+        Dim typed_word_count As Integer
 
         Dim i As Integer
         Dim p As Integer
         Dim i1 As Integer
         Dim p1 As Integer
-        Dim box1 As String
+        Dim typed_text As String
 
         Dim full_mistakes As Integer
         Dim half_mistakes As Integer
@@ -61,40 +61,39 @@ Partial Public Class XTypingTest_Form3
         Dim gross_wpm As Double
         Dim net_wpm As Double
 
-        box1 = RichTextBox2.Text
-        box2 = RichTextBox1.Text
+        typed_text = RichTextBox2.Text
+        passage_text = RichTextBox1.Text
 
         ' When RichTextBox2 is empty, neither box is cleaned and the whole scoring block below is
         ' skipped. The result labels keep their previous values and only the layout switch runs.
-        If box1.Length <> 0 Then
+        If typed_text.Length <> 0 Then
 
             ' VB strings have no escapes, so this replaces the three characters \\n literally, not
             ' a line break. CR LF pairs are replaced on the next line.
-            box1 = removeQuotes(box1.Replace("\\n", " "))
-            box1 = Replace(box1, Chr(13) & Chr(10), " ")
-            box1 = RemoveWhitespace(box1)
-            box1 = TrimAllWhitespace(box1)
-            box1 = box1.TrimEnd()
-            box1 = box1.TrimStart()
+            typed_text = removeQuotes(typed_text.Replace("\\n", " "))
+            typed_text = Replace(typed_text, Chr(13) & Chr(10), " ")
+            typed_text = RemoveWhitespace(typed_text)
+            typed_text = TrimAllWhitespace(typed_text)
+            typed_text = typed_text.TrimEnd()
+            typed_text = typed_text.TrimStart()
 
-            box2 = removeQuotes(box2.Replace("\\n", " "))
-            box2 = Replace(box2, Chr(13) & Chr(10), " ")
-            box2 = RemoveWhitespace(box2)
-            box2 = TrimAllWhitespace(box2)
-            box2 = box2.TrimEnd()
-            If Strings.Right(box1, 1) <> " " Then
+            passage_text = removeQuotes(passage_text.Replace("\\n", " "))
+            passage_text = Replace(passage_text, Chr(13) & Chr(10), " ")
+            passage_text = RemoveWhitespace(passage_text)
+            passage_text = TrimAllWhitespace(passage_text)
+            passage_text = passage_text.TrimEnd()
+            If Strings.Right(typed_text, 1) <> " " Then
             End If
         End If
 
         ' The split is on single spaces, so any run of spaces left in the text would yield empty
         ' entries that count as words and shift the alignment. An empty string still splits into
         ' one element.
-        Dim total_box1_words() As String = box2.Split(New Char() {" "c})
-        Dim total_box2_words() As String = box1.Split(New Char() {" "c})
-        ' Despite the names, total_box1_words holds the words of RichTextBox1 and total_box2_words
-        ' those of RichTextBox2. p walks the first array and i1 the second.
-        Dim total_words As Integer = Linq.Enumerable.Count(total_box1_words)
-        correct_length = Linq.Enumerable.Count(total_box2_words)
+        Dim passage_words() As String = passage_text.Split(New Char() {" "c})
+        Dim typed_words() As String = typed_text.Split(New Char() {" "c})
+        ' p walks passage_words and i1 typed_words.
+        Dim passage_word_count As Integer = Linq.Enumerable.Count(passage_words)
+        typed_word_count = Linq.Enumerable.Count(typed_words)
 
         p1 = 0
         p = 0
@@ -113,47 +112,47 @@ Partial Public Class XTypingTest_Form3
 
 
         ' The loop runs at most as many times as the shorter word list.
-        If total_words > correct_length Then
-            length = correct_length
+        If passage_word_count > typed_word_count Then
+            length = typed_word_count
         Else
-            length = total_words
+            length = passage_word_count
         End If
 
 
-        If box1.Length <> 0 Then
+        If typed_text.Length <> 0 Then
             For i = 1 To length
                 ' A step can advance an index by two, so the list ends can be reached before the
                 ' loop count runs out.
-                If p >= total_words Or i1 >= total_words Or i1 >= correct_length Or p >= correct_length Then
+                If p >= passage_word_count Or i1 >= passage_word_count Or i1 >= typed_word_count Or p >= typed_word_count Then
                     Exit For
                 End If
-                If total_box1_words(p) = total_box2_words(i1) Then
-                    show_passage = show_passage + " " + total_box1_words(p)
+                If passage_words(p) = typed_words(i1) Then
+                    show_passage = show_passage + " " + passage_words(p)
                     correct_words = correct_words + 1
                     p = p + 1
                     i1 = i1 + 1
 
-                ElseIf ((Compare(total_box1_words(p), total_box2_words(i1))) >= 0.5 And total_box2_words(i1).Length <= total_box1_words(p).Length) Then
+                ElseIf ((Compare(passage_words(p), typed_words(i1))) >= 0.5 And typed_words(i1).Length <= passage_words(p).Length) Then
 
                     ' exam1 marks a half mistake with ( ) and other styles with { }. kurti puts ¼
                     ' and ½ where the other layouts put brackets.
                     If global_exam_style = "exam1" Then
                         If global_language_type = "gail" Or global_language_type = "inscript" Or global_language_type = "english" Or global_language_type = "raavi" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "(" + total_box1_words(p) + ")"
+                            show_passage = show_passage + " " + typed_words(i1) + "(" + passage_words(p) + ")"
                         ElseIf global_language_type = "kurti" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "¼" + total_box1_words(p) + "½"
+                            show_passage = show_passage + " " + typed_words(i1) + "¼" + passage_words(p) + "½"
                         ElseIf global_language_type = "asees" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "(" + total_box1_words(p) + ")"
+                            show_passage = show_passage + " " + typed_words(i1) + "(" + passage_words(p) + ")"
                         End If
 
                     Else
 
                         If global_language_type = "gail" Or global_language_type = "inscript" Or global_language_type = "english" Or global_language_type = "raavi" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "{" + total_box1_words(p) + "}"
+                            show_passage = show_passage + " " + typed_words(i1) + "{" + passage_words(p) + "}"
                         ElseIf global_language_type = "kurti" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "¼" + total_box1_words(p) + "½"
+                            show_passage = show_passage + " " + typed_words(i1) + "¼" + passage_words(p) + "½"
                         ElseIf global_language_type = "asees" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "(" + total_box1_words(p) + ")"
+                            show_passage = show_passage + " " + typed_words(i1) + "(" + passage_words(p) + ")"
                         End If
 
                     End If
@@ -164,55 +163,55 @@ Partial Public Class XTypingTest_Form3
                     half_mistakes = half_mistakes + 1
 
 
-                ElseIf correct_length >= i1 + 2 AndAlso total_box1_words(p) = total_box2_words(i1 + 1) Then
+                ElseIf typed_word_count >= i1 + 2 AndAlso passage_words(p) = typed_words(i1 + 1) Then
 
                     If global_exam_style = "exam1" Then
-                        show_passage = show_passage + " " + total_box2_words(i1 + 1)
+                        show_passage = show_passage + " " + typed_words(i1 + 1)
                     Else
-                        show_passage = show_passage + " " + "+" + total_box2_words(i1) + " " + total_box2_words(i1 + 1)
+                        show_passage = show_passage + " " + "+" + typed_words(i1) + " " + typed_words(i1 + 1)
                     End If
 
                     press_extra = press_extra + 1
                     ' An extra word of six or more characters also costs a penalty stroke.
-                    If total_box2_words(i1).Length >= 6 Then
+                    If typed_words(i1).Length >= 6 Then
                         panelty_strokes = panelty_strokes + 1
                     End If
                     i1 = i1 + 2
                     p = p + 1
 
 
-                ElseIf total_words >= p + 2 AndAlso total_box1_words(p + 1) = total_box2_words(i1) Then
+                ElseIf passage_word_count >= p + 2 AndAlso passage_words(p + 1) = typed_words(i1) Then
                     If global_exam_style = "exam1" Then
-                        show_passage = show_passage + " " + total_box2_words(i1)
+                        show_passage = show_passage + " " + typed_words(i1)
                     Else
-                        show_passage = show_passage + " " + "-" + total_box1_words(p) + " " + total_box2_words(i1)
+                        show_passage = show_passage + " " + "-" + passage_words(p) + " " + typed_words(i1)
                     End If
                     p = p + 2
                     i1 = i1 + 1
                     press_extra = press_extra + 1
 
-                ElseIf ((Compare(total_box1_words(p), total_box2_words(i1))) < 0.5) Or total_box2_words(i1).Length > total_box1_words(p).Length Then
+                ElseIf ((Compare(passage_words(p), typed_words(i1))) < 0.5) Or typed_words(i1).Length > passage_words(p).Length Then
                     If global_exam_style = "exam1" Then
                         If global_language_type = "gail" Or global_language_type = "english" Or global_language_type = "inscript" Or global_language_type = "raavi" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "(" + total_box1_words(p) + ")"
+                            show_passage = show_passage + " " + typed_words(i1) + "(" + passage_words(p) + ")"
 
 
                         ElseIf global_language_type = "kurti" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "¼" + total_box1_words(p) + "½"
+                            show_passage = show_passage + " " + typed_words(i1) + "¼" + passage_words(p) + "½"
 
                         ElseIf global_language_type = "asees" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "(" + total_box1_words(p) + ")"
+                            show_passage = show_passage + " " + typed_words(i1) + "(" + passage_words(p) + ")"
                         End If
                     Else
                         If global_language_type = "gail" Or global_language_type = "english" Or global_language_type = "inscript" Or global_language_type = "raavi" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "((" + total_box1_words(p) + "))"
+                            show_passage = show_passage + " " + typed_words(i1) + "((" + passage_words(p) + "))"
 
 
                         ElseIf global_language_type = "kurti" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "¼¼" + total_box1_words(p) + "½½"
+                            show_passage = show_passage + " " + typed_words(i1) + "¼¼" + passage_words(p) + "½½"
 
                         ElseIf global_language_type = "asees" Then
-                            show_passage = show_passage + " " + total_box2_words(i1) + "((" + total_box1_words(p) + "))"
+                            show_passage = show_passage + " " + typed_words(i1) + "((" + passage_words(p) + "))"
                         End If
                     End If
 
@@ -220,7 +219,7 @@ Partial Public Class XTypingTest_Form3
 
                     ' A word at least three characters longer than its counterpart adds a penalty.
                     ' For example, 7 characters against 4 does.
-                    If total_box2_words(i1).Length >= total_box1_words(p).Length + 3 Then
+                    If typed_words(i1).Length >= passage_words(p).Length + 3 Then
                         panelty_strokes = panelty_strokes + 1
                     End If
 
@@ -252,7 +251,7 @@ Partial Public Class XTypingTest_Form3
 
             ' If every word in RichTextBox2 was counted in press_extra, net strokes are zero
             ' whatever was typed.
-            If press_extra = Linq.Enumerable.Count(total_box2_words) Then
+            If press_extra = Linq.Enumerable.Count(typed_words) Then
                 net_strokes = 0
             Else
                 net_strokes = gross_strokes - gross_error_hits
@@ -339,13 +338,13 @@ Partial Public Class XTypingTest_Form3
             net_speed = System.Convert.ToInt32(success_key_press / average_words)
 
             gross_speed_wpm.Text = System.Convert.ToInt32(gross_speed)
-            total_typed_words.Text = Linq.Enumerable.Count(total_box2_words)
+            total_typed_words.Text = Linq.Enumerable.Count(typed_words)
             ' Here half mistakes count at half weight, so 2 extras and 3 halves show 3.5.
             ' result2_mistakes counts them in full and shows 5.
             mistakes_only.Text = press_extra + half_mistakes / 2
             net_speed_wpm.Text = System.Convert.ToInt32(correct_words / time_spent.TotalMinutes)
             right_typed_words.Text = correct_words
-            accuracy_method2.Text = System.Convert.ToInt32(correct_words / Linq.Enumerable.Count(total_box2_words) * 100) & " %"
+            accuracy_method2.Text = System.Convert.ToInt32(correct_words / Linq.Enumerable.Count(typed_words) * 100) & " %"
 
             passage.Text = show_passage
             result2_gross_strokes.Text = System.Convert.ToInt32(gross_strokes)
@@ -355,7 +354,7 @@ Partial Public Class XTypingTest_Form3
             result2_net_speed_wpm.Text = System.Convert.ToInt32(net_strokes / 5 / time_spent.TotalMinutes)
             result2_accuracy.Text = System.Convert.ToInt32(net_strokes / gross_strokes * 100) & " %"
             result2_gross_speed_wpm.Text = System.Convert.ToInt32(gross_strokes / 5 / time_spent.TotalMinutes)
-            result2_total_words_typed.Text = Linq.Enumerable.Count(total_box2_words)
+            result2_total_words_typed.Text = Linq.Enumerable.Count(typed_words)
             result2_mistakes.Text = press_extra + half_mistakes
             result2_netspeed_wpm.Text = System.Convert.ToInt32(net_strokes / 5 / time_spent.TotalMinutes)
             result2_right_words_typed.Text = correct_words

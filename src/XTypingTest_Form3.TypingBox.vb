@@ -1,7 +1,7 @@
 Partial Public Class XTypingTest_Form3
     Inherits System.Windows.Forms.Form
 
-    Private Sub RichTextBox2_TextChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox2.TextChanged
+    Private Sub RichTextBox2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichTextBox2.TextChanged
         Type_text_panel.Visible = False
         If (Type_text_panel.Visible = False) Then
             Timer2.Enabled = True

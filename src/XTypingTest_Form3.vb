@@ -208,8 +208,8 @@ Partial Public Class XTypingTest_Form3
     Dim CH As Integer = Me.Height
     Dim IW As Integer = Me.Width
     Dim IH As Integer = Me.Height
-    Dim kik_index As Integer
-    Dim kik_line As Integer
+    Dim highlight_index As Integer
+    Dim highlight_line As Integer
     Dim count_right As Integer = 0
     Dim count_wrong As Integer = 0
     Dim lesson_type As String = ""
