@@ -40,9 +40,7 @@ Public Class Form4
     ''' </summary>
     Private Sub Form4_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         global_language_type = "english"
-        Dim sKLID As String
-        sKLID = "00000409"
-        LoadKeyboardLayout(sKLID, 2)
+        LoadKeyboardLayout("00000409", 2)
         Dim myculture As New Globalization.CultureInfo("en-US")
         InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
         close_database()
@@ -513,9 +511,7 @@ Public Class Form4
     Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged
         If RadioButton2.Checked = True Then
             global_language_type = "english"
-            Dim sKLID As String
-            sKLID = "00000409"
-            LoadKeyboardLayout(sKLID, 2)
+            LoadKeyboardLayout("00000409", 2)
             Dim myculture As New Globalization.CultureInfo("en-US")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
 
@@ -546,9 +542,7 @@ Public Class Form4
     Private Sub RadioButton5_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton5.CheckedChanged
         If RadioButton5.Checked = True Then
             global_language_type = "kurti"
-            Dim sKLID As String
-            sKLID = "00000409"
-            LoadKeyboardLayout(sKLID, 2)
+            LoadKeyboardLayout("00000409", 2)
             Dim myculture As New Globalization.CultureInfo("en-US")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
             refresh_datagridview(global_language_type)
@@ -562,9 +556,7 @@ Public Class Form4
         If RadioButton3.Checked = True Then
             global_language_type = "inscript"
             Dim TotalInLang As Integer = InputLanguage.InstalledInputLanguages.Count
-            Dim sKLID As String
-            sKLID = "00000439"
-            LoadKeyboardLayout(sKLID, 2)
+            LoadKeyboardLayout("00000439", 2)
             Dim myculture As New Globalization.CultureInfo("hi-IN")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
             Dim sInputLangs As String = "devanagari - inscript"
@@ -592,9 +584,7 @@ Public Class Form4
         If RadioButton4.Checked = True Then
             global_language_type = "raavi"
             Dim TotalInLang As Integer = InputLanguage.InstalledInputLanguages.Count
-            Dim sKLID As String
-            sKLID = "00000446"
-            LoadKeyboardLayout(sKLID, 2)
+            LoadKeyboardLayout("00000446", 2)
             Dim myculture As New Globalization.CultureInfo("pa")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
             For x As Integer = 0 To TotalInLang - 1
@@ -615,9 +605,7 @@ Public Class Form4
     Private Sub RadioButton6_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton6.CheckedChanged
         If RadioButton6.Checked = True Then
             global_language_type = "asees"
-            Dim sKLID As String
-            sKLID = "00000409"
-            LoadKeyboardLayout(sKLID, 2)
+            LoadKeyboardLayout("00000409", 2)
             Dim myculture As New Globalization.CultureInfo("en-US")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
             refresh_datagridview(global_language_type)
@@ -651,12 +639,9 @@ Public Class Form4
         dgv.Columns(4).Width = 60
         dgv.Columns(5).Name = "Run"
         dgv.Columns(5).Width = 60
-        Dim b As Integer = 0
-        Dim myrow As Integer = 1
         For x As Integer = 0 To 19
             Dim row_n As Integer = dgv.Rows.Add()
-            Dim r As New DataGridViewRow
-            r = dgv.Rows(row_n)
+            Dim r As DataGridViewRow = dgv.Rows(row_n)
             r.Cells(0).Value = x + 1
             r.Cells(1).Value = load_lesson_data(x + 1, global_language_type)
             r.Cells(2).Value = load_lesson_time(x + 1, global_language_type)
@@ -694,14 +679,11 @@ Public Class Form4
     ''' This one handler serves both the Edit column (4) and the Run column (5).
     ''' </summary>
     Private Sub dgv_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-        Dim aRowIndex, aColumnIndex As Integer
-        aRowIndex = Integer.Parse(e.RowIndex.ToString())
-        aColumnIndex = Integer.Parse(e.ColumnIndex.ToString())
-        If aRowIndex >= 0 Then
-            If aColumnIndex = 4 Then
-                practise_lesson_edit_datagridview(dgv.Rows(aRowIndex).Cells(4).Tag)
-            ElseIf aColumnIndex = 5 Then
-                practise_lesson_run_datagridview(dgv.Rows(aRowIndex).Cells(5).Tag)
+        If e.RowIndex >= 0 Then
+            If e.ColumnIndex = 4 Then
+                practise_lesson_edit_datagridview(dgv.Rows(e.RowIndex).Cells(4).Tag)
+            ElseIf e.ColumnIndex = 5 Then
+                practise_lesson_run_datagridview(dgv.Rows(e.RowIndex).Cells(5).Tag)
             End If
         End If
     End Sub
@@ -741,9 +723,6 @@ Public Class Form4
     ''' </summary>
     Sub refresh_datagridview(ByVal lesson_type As String)
         dgv.Rows.Clear()
-        Dim currentProd As Integer = 1
-        Dim myrow As Integer = 1
-        Dim mycol As Integer = 1
         dgv.ColumnCount = 6
         dgv.Columns(0).Name = "Sr No."
         dgv.Columns(0).Width = 40
@@ -767,12 +746,9 @@ Public Class Form4
         dgv.Columns(4).Width = 60
         dgv.Columns(5).Name = "Run"
         dgv.Columns(5).Width = 60
-        Dim b As Integer = 0
-        Dim tab_col As Integer = 1
         For x As Integer = 0 To 54
             Dim row_n As Integer = dgv.Rows.Add()
-            Dim r As New DataGridViewRow
-            r = dgv.Rows(row_n)
+            Dim r As DataGridViewRow = dgv.Rows(row_n)
             r.Cells(0).Value = x + 1
             ' The markup is stripped for display only. For example,
             ' "<div>a&nbsp;&quot;b&quot;</div>" shows as a"b". The double-space replace is a

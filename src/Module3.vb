@@ -12,11 +12,10 @@ Module Module3
     ''' </summary>
     Function shuffle(ByVal stc As String) As String
         Dim new_stc As String = ""
-        Dim new_shuffle = stc
         Dim words As String()
         Dim order As Integer()
 
-        words = new_shuffle.Split(" ")
+        words = stc.Split(" ")
 
         ' Sorting the indexes 0 to n-1 on a fresh random key for each element gives a permutation,
         ' so each word appears exactly once.

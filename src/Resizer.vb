@@ -23,8 +23,8 @@ Public Class Resizer
     ''' </summary>
     Public Sub get_data_adjust_pic(ByVal pb As PictureBox, ByVal formx As Form)
         ' Get the original position ratios of the picture.
-        mypicinfo.xratiowidth = Convert.ToDouble(pb.Left) / Convert.ToDouble(formx.ClientSize.Width)
-        mypicinfo.xratioheight = Convert.ToDouble(pb.Top) / Convert.ToDouble(formx.ClientSize.Height)
+        mypicinfo.xratiowidth = pb.Left / formx.ClientSize.Width
+        mypicinfo.xratioheight = pb.Top / formx.ClientSize.Height
     End Sub
     Public Sub set_data_adjust_pic(ByVal pb As PictureBox, ByVal formx As Form)
         ' Example: Left 200 on width 800 gives a ratio of 0.25. At width 1000 it gives 250 - 70 =

@@ -229,9 +229,7 @@ Partial Public Class XTypingTest_Form3
             ' character instead of being added.
             If count_aaddhhaa_char >= 1 And bot_char = True And count_bottom_char > 1 Then
 
-                Dim modify_string As String
-                modify_string = RichTextBox2.Text
-                RichTextBox2.Text = modify_string.Remove(RichTextBox2.TextLength - 1, 1).Insert(RichTextBox2.TextLength - 1, e.KeyChar)
+                RichTextBox2.Text = RichTextBox2.Text.Remove(RichTextBox2.TextLength - 1, 1).Insert(RichTextBox2.TextLength - 1, e.KeyChar)
                 e.Handled = True
             ElseIf count_aaddhhaa_char >= 1 And bot_char = True And count_bottom_char = 1 Then
                 e.Handled = False
@@ -252,32 +250,22 @@ Partial Public Class XTypingTest_Form3
                 ' Insert at TextLength-1 puts the top sign before the last character. For example,
                 ' "ab" plus top sign t gives "atb".
                 If top_char = True And count_top_char = 1 And count_bottom_char > 1 Then
-                    Dim modify_string As String
-                    modify_string = RichTextBox2.Text
-                    RichTextBox2.Text = modify_string.Insert(RichTextBox2.TextLength - 1, e.KeyChar)
+                    RichTextBox2.Text = RichTextBox2.Text.Insert(RichTextBox2.TextLength - 1, e.KeyChar)
                     e.Handled = True
                 ElseIf top_char = True And count_top_char >= 1 And count_bottom_char >= 1 Then
-                    Dim modify_string As String
-                    modify_string = RichTextBox2.Text
-                    RichTextBox2.Text = modify_string.Remove(RichTextBox2.TextLength - 2, 1).Insert(RichTextBox2.TextLength - 2, e.KeyChar)
+                    RichTextBox2.Text = RichTextBox2.Text.Remove(RichTextBox2.TextLength - 2, 1).Insert(RichTextBox2.TextLength - 2, e.KeyChar)
                     e.Handled = True
 
                 ElseIf top_char = True And count_top_char > 1 And count_100_char = 0 Then
-                    Dim modify_string As String
-                    modify_string = RichTextBox2.Text
-                    RichTextBox2.Text = modify_string.Remove(RichTextBox2.TextLength - 1, 1).Insert(RichTextBox2.TextLength - 1, e.KeyChar)
+                    RichTextBox2.Text = RichTextBox2.Text.Remove(RichTextBox2.TextLength - 1, 1).Insert(RichTextBox2.TextLength - 1, e.KeyChar)
                     e.Handled = True
 
                 ElseIf bot_char = True And count_bottom_char > 1 And count_100_char = 0 Then
-                    Dim modify_string As String
-                    modify_string = RichTextBox2.Text
-                    RichTextBox2.Text = modify_string.Remove(RichTextBox2.TextLength - 1, 1).Insert(RichTextBox2.TextLength - 1, e.KeyChar)
+                    RichTextBox2.Text = RichTextBox2.Text.Remove(RichTextBox2.TextLength - 1, 1).Insert(RichTextBox2.TextLength - 1, e.KeyChar)
                     e.Handled = True
 
                 ElseIf third_char = True And count_third_char > 1 And count_100_char = 0 Then
-                    Dim modify_string As String
-                    modify_string = RichTextBox2.Text
-                    RichTextBox2.Text = modify_string.Remove(RichTextBox2.TextLength - 1, 1).Insert(RichTextBox2.TextLength - 1, e.KeyChar)
+                    RichTextBox2.Text = RichTextBox2.Text.Remove(RichTextBox2.TextLength - 1, 1).Insert(RichTextBox2.TextLength - 1, e.KeyChar)
                     e.Handled = True
                 End If
 
@@ -422,9 +410,7 @@ Partial Public Class XTypingTest_Form3
 
         ' Words come from splitting on single spaces. Two spaces in a row in the reference give an
         ' empty word that still takes an index.
-        Dim Words() As String
-        ReDim Words(RichTextBox1.Text.Split(" ").Length)
-        Words = RichTextBox1.Text.Split(" ")
+        Dim Words() As String = RichTextBox1.Text.Split(" ")
 
 
         Dim str1 As String = RichTextBox2.Text
@@ -459,8 +445,8 @@ Partial Public Class XTypingTest_Form3
 
                 Dim postition_of_end_space As Integer
                 ' The extra space lets IndexOf find an end for the last reference word too.
-                Dim str_three As String = RichTextBox1.Text & " "
-                postition_of_space = str_three.IndexOf(" ", start_point)
+                Dim reference_text As String = RichTextBox1.Text & " "
+                postition_of_space = reference_text.IndexOf(" ", start_point)
                 words_size = postition_of_space - start_point
                 ' In exam1, the finished word turns light green and the next word is marked red on
                 ' blue.
@@ -473,8 +459,7 @@ Partial Public Class XTypingTest_Form3
                 ' start_point moves past the space to the first character of the next reference
                 ' word.
                 start_point = postition_of_space + 1
-                Dim str_two As String = RichTextBox1.Text & " "
-                postition_of_end_space = str_two.IndexOf(" ", start_point)
+                postition_of_end_space = reference_text.IndexOf(" ", start_point)
 
                 words_size = postition_of_end_space - start_point
                 ' After the last word there is no next word to mark, and Mono refuses a negative
@@ -490,9 +475,7 @@ Partial Public Class XTypingTest_Form3
 
 
                 If global_language_type = "gail" Then
-                    Dim Words_2() As String
-                    ReDim Words_2(RichTextBox2.Text.Split(" ").Length)
-                    Words_2 = RichTextBox2.Text.Split(" ")
+                    Dim Words_2() As String = RichTextBox2.Text.Split(" ")
                     ' Here the text already ends in the typed space, so the last split item is
                     ' empty and the word is the second-to-last. For example, "ab cd " gives "cd".
                     match = Words_2(Words_2.Length - 2)

@@ -28,7 +28,6 @@ Partial Public Class XTypingTest_Form3
         Dim i As Integer
         Dim p As Integer
         Dim i1 As Integer
-        Dim p1 As Integer
         Dim typed_text As String
 
         Dim full_mistakes As Integer
@@ -46,15 +45,12 @@ Partial Public Class XTypingTest_Form3
         Dim press_extra As Integer
         Dim show_passage As String
 
-        Dim total_count_from_stglobal As Integer
         ' Elapsed time is the given time less form_time. With time_given_seconds 600 and form_time
         ' 150 this is 450 s, shown as 7:30. A test ended within its first second counts one second,
         ' so the speeds below never divide by zero.
         Dim time_spent As System.TimeSpan = System.TimeSpan.FromSeconds(Math.Max(time_given_seconds - form_time, 1))
         Dim correct_without_panelty_net_count As Integer
 
-        Dim length_stglobal As Integer
-        length_stglobal = stglobal.Length
         Dim length As Integer
         show_passage = ""
 
@@ -95,7 +91,6 @@ Partial Public Class XTypingTest_Form3
         Dim passage_word_count As Integer = Linq.Enumerable.Count(passage_words)
         typed_word_count = Linq.Enumerable.Count(typed_words)
 
-        p1 = 0
         p = 0
         i1 = 0
         panelty_strokes = 0
@@ -231,9 +226,6 @@ Partial Public Class XTypingTest_Form3
 
             Next
 
-            Dim text As String
-            text = stglobal
-            total_count_from_stglobal = text.Split(" "c).Length - 1
 
             XTypingModule2.all_key_press = count_total_key_press
             XTypingModule2.success_key_press = count_success_keys
@@ -269,7 +261,7 @@ Partial Public Class XTypingTest_Form3
             gross_wpm = (correct_without_panelty_net_count * 60) / time_spent.TotalMinutes
             net_wpm = correct_without_panelty_net_count / 5 / time_spent.TotalMinutes
 
-            GS_NS.Text = System.Convert.ToInt32(gross_strokes) & ", " & System.Convert.ToInt32(net_strokes)
+            GS_NS.Text = gross_strokes & ", " & net_strokes
             Gspeedwpm.Text = System.Convert.ToInt32(gross_strokes / 5 / time_spent.TotalMinutes)
 
 
@@ -337,7 +329,7 @@ Partial Public Class XTypingTest_Form3
             gross_speed = System.Convert.ToInt32((XTypingModule2.all_key_press - count_space_keys_pressed) / average_words)
             net_speed = System.Convert.ToInt32(success_key_press / average_words)
 
-            gross_speed_wpm.Text = System.Convert.ToInt32(gross_speed)
+            gross_speed_wpm.Text = gross_speed
             total_typed_words.Text = Linq.Enumerable.Count(typed_words)
             ' Here half mistakes count at half weight, so 2 extras and 3 halves show 3.5.
             ' result2_mistakes counts them in full and shows 5.
@@ -347,7 +339,7 @@ Partial Public Class XTypingTest_Form3
             accuracy_method2.Text = System.Convert.ToInt32(correct_words / Linq.Enumerable.Count(typed_words) * 100) & " %"
 
             passage.Text = show_passage
-            result2_gross_strokes.Text = System.Convert.ToInt32(gross_strokes)
+            result2_gross_strokes.Text = gross_strokes
             result2_gross_speed.Text = System.Convert.ToInt32(gross_strokes / 5 / time_spent.TotalMinutes)
             result2_error_hits.Text = System.Convert.ToInt32(full_mistakes * 5)
             result2_net_speed.Text = System.Convert.ToInt32(net_strokes * 60 / time_spent.TotalMinutes)
@@ -382,10 +374,7 @@ Partial Public Class XTypingTest_Form3
 
             End If
 
-            Dim timing2 As System.TimeSpan = System.TimeSpan.FromSeconds(time_given_seconds)
-            Dim time_taken_by_student2 As System.TimeSpan = System.TimeSpan.FromSeconds(time_given_seconds - form_time)
-
-            result2_time_taken.Text = timing2.Minutes & ":" & timing2.Seconds & ",  " & time_taken_by_student2.Minutes & ":" & time_taken_by_student2.Seconds
+            result2_time_taken.Text = timing.Minutes & ":" & timing.Seconds & ",  " & time_taken_by_student.Minutes & ":" & time_taken_by_student.Seconds
         End If
 
 
@@ -404,11 +393,6 @@ Partial Public Class XTypingTest_Form3
         Type_text_panel.Visible = False
         GroupBox1.Visible = False
         Button3.Visible = False
-
-        Dim minutes As Integer = time_spent.Minutes
-        Dim minutes_string As String = minutes.ToString
-        Dim seconds As Integer = time_spent.Seconds
-        Dim seconds_string As String = seconds.ToString
 
         If XTypingModule2.all_key_press = 0 Or XTypingModule2.success_key_press = 0 Then
 
@@ -464,14 +448,7 @@ Partial Public Class XTypingTest_Form3
     End Sub
 
     Public Sub progress_report()
-        Dim tail As Integer
-        tail = stglobal.Length - 1
-        Dim split() As String
-        Dim str As String
-        str = stglobal
-        Dim length As Integer
-        split = str.Split(New Char() {" "c})
-        length = split.Length
+        Dim length As Integer = stglobal.Split(New Char() {" "c}).Length
         ' Progress is keytrack against the word count of stglobal, floored by Int. 150 of 200
         ' gives 75. Results load only once keytrack reaches the full count.
         Dim percentage As Single = Int(keytrack / length * 100)
