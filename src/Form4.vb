@@ -22,8 +22,8 @@ Public Class Form4
     Dim EnglishInput As InputLanguage
     Dim punjabiInput As InputLanguage
     ''' <summary>
-    ''' flags 2 is KLF_SUBSTITUTE_OK. Each handler calls this with a layout id and then sets the
-    ''' matching culture.
+    ''' Each handler calls this with a layout id and KLF_SUBSTITUTE_OK, and then sets the matching
+    ''' culture.
     ''' </summary>
     Private Declare Function LoadKeyboardLayout Lib "user32.dll" Alias "LoadKeyboardLayoutA" (ByVal pwszKLID As String, ByVal flags As Integer) As Integer
 
@@ -40,7 +40,7 @@ Public Class Form4
     ''' </summary>
     Private Sub Form4_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         global_language_type = "english"
-        LoadKeyboardLayout("00000409", 2)
+        LoadKeyboardLayout("00000409", KLF_SUBSTITUTE_OK)
         Dim myculture As New Globalization.CultureInfo("en-US")
         InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
         close_database()
@@ -77,7 +77,7 @@ Public Class Form4
         panel_for_tlp.BringToFront()
         resize_first_time = True
         load_fonts()
-        cmycustomcolors = Color.FromArgb(242, 238, 207)
+        cmycustomcolors = skincolor
         tabcontrol1.Visible = False
         ' Setting Anchor after Dock resets Dock to None. Code that shows dadpanel1 therefore sets
         ' DockStyle.Fill again each time.
@@ -184,9 +184,7 @@ Public Class Form4
     Sub active_course()
     End Sub
     Sub active_information()
-        Dim selected_myCOLOR As Color = Color.FromArgb(124, 121, 246)
-        Dim myCOLOR As Color = Color.FromArgb(242, 238, 207)
-        LinkLabel2.BackColor = myCOLOR
+        LinkLabel2.BackColor = skincolor
         LinkLabel2.Enabled = False
     End Sub
     Sub update_lesson_status_pics()
@@ -511,7 +509,7 @@ Public Class Form4
     Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged
         If RadioButton2.Checked = True Then
             global_language_type = "english"
-            LoadKeyboardLayout("00000409", 2)
+            LoadKeyboardLayout("00000409", KLF_SUBSTITUTE_OK)
             Dim myculture As New Globalization.CultureInfo("en-US")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
 
@@ -542,7 +540,7 @@ Public Class Form4
     Private Sub RadioButton5_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton5.CheckedChanged
         If RadioButton5.Checked = True Then
             global_language_type = "kurti"
-            LoadKeyboardLayout("00000409", 2)
+            LoadKeyboardLayout("00000409", KLF_SUBSTITUTE_OK)
             Dim myculture As New Globalization.CultureInfo("en-US")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
             refresh_datagridview(global_language_type)
@@ -556,7 +554,7 @@ Public Class Form4
         If RadioButton3.Checked = True Then
             global_language_type = "inscript"
             Dim TotalInLang As Integer = InputLanguage.InstalledInputLanguages.Count
-            LoadKeyboardLayout("00000439", 2)
+            LoadKeyboardLayout("00000439", KLF_SUBSTITUTE_OK)
             Dim myculture As New Globalization.CultureInfo("hi-IN")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
             Dim sInputLangs As String = "devanagari - inscript"
@@ -584,7 +582,7 @@ Public Class Form4
         If RadioButton4.Checked = True Then
             global_language_type = "raavi"
             Dim TotalInLang As Integer = InputLanguage.InstalledInputLanguages.Count
-            LoadKeyboardLayout("00000446", 2)
+            LoadKeyboardLayout("00000446", KLF_SUBSTITUTE_OK)
             Dim myculture As New Globalization.CultureInfo("pa")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
             For x As Integer = 0 To TotalInLang - 1
@@ -605,7 +603,7 @@ Public Class Form4
     Private Sub RadioButton6_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton6.CheckedChanged
         If RadioButton6.Checked = True Then
             global_language_type = "asees"
-            LoadKeyboardLayout("00000409", 2)
+            LoadKeyboardLayout("00000409", KLF_SUBSTITUTE_OK)
             Dim myculture As New Globalization.CultureInfo("en-US")
             InputLanguage.CurrentInputLanguage = InputLanguage.FromCulture(myculture)
             refresh_datagridview(global_language_type)

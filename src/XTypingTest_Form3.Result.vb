@@ -259,10 +259,10 @@ Partial Public Class XTypingTest_Form3
             ' With 1500 strokes and 30 net error hits, this gives 1470 * 60 / 7.5 = 11760, and the
             ' next line gives 39.2.
             gross_wpm = (correct_without_panelty_net_count * 60) / time_spent.TotalMinutes
-            net_wpm = correct_without_panelty_net_count / 5 / time_spent.TotalMinutes
+            net_wpm = correct_without_panelty_net_count / average_words / time_spent.TotalMinutes
 
             GS_NS.Text = gross_strokes & ", " & net_strokes
-            Gspeedwpm.Text = System.Convert.ToInt32(gross_strokes / 5 / time_spent.TotalMinutes)
+            Gspeedwpm.Text = System.Convert.ToInt32(gross_strokes / average_words / time_spent.TotalMinutes)
 
 
             fullmistakes_panelties.Text = press_extra & ", " & panelty_strokes
@@ -270,7 +270,7 @@ Partial Public Class XTypingTest_Form3
             gross_error.Text = full_mistakes & ", " & gross_error_hits
             netspeeddph.Text = System.Convert.ToInt32((net_strokes * 60) / time_spent.TotalMinutes)
 
-            netspeedwpm.Text = System.Convert.ToInt32(net_strokes / 5 / time_spent.TotalMinutes)
+            netspeedwpm.Text = System.Convert.ToInt32(net_strokes / average_words / time_spent.TotalMinutes)
 
             half_mistake.Text = half_mistakes
             ' net_strokes / gross_strokes is Double division. 1480 of 1500 gives 98.67, shown as
@@ -340,15 +340,15 @@ Partial Public Class XTypingTest_Form3
 
             passage.Text = show_passage
             result2_gross_strokes.Text = gross_strokes
-            result2_gross_speed.Text = System.Convert.ToInt32(gross_strokes / 5 / time_spent.TotalMinutes)
-            result2_error_hits.Text = System.Convert.ToInt32(full_mistakes * 5)
+            result2_gross_speed.Text = System.Convert.ToInt32(gross_strokes / average_words / time_spent.TotalMinutes)
+            result2_error_hits.Text = gross_error_hits
             result2_net_speed.Text = System.Convert.ToInt32(net_strokes * 60 / time_spent.TotalMinutes)
-            result2_net_speed_wpm.Text = System.Convert.ToInt32(net_strokes / 5 / time_spent.TotalMinutes)
+            result2_net_speed_wpm.Text = System.Convert.ToInt32(net_strokes / average_words / time_spent.TotalMinutes)
             result2_accuracy.Text = System.Convert.ToInt32(net_strokes / gross_strokes * 100) & " %"
-            result2_gross_speed_wpm.Text = System.Convert.ToInt32(gross_strokes / 5 / time_spent.TotalMinutes)
+            result2_gross_speed_wpm.Text = System.Convert.ToInt32(gross_strokes / average_words / time_spent.TotalMinutes)
             result2_total_words_typed.Text = Linq.Enumerable.Count(typed_words)
             result2_mistakes.Text = press_extra + half_mistakes
-            result2_netspeed_wpm.Text = System.Convert.ToInt32(net_strokes / 5 / time_spent.TotalMinutes)
+            result2_netspeed_wpm.Text = System.Convert.ToInt32(net_strokes / average_words / time_spent.TotalMinutes)
             result2_right_words_typed.Text = correct_words
             result2_sec2_accuracy.Text = System.Convert.ToInt32(net_strokes / gross_strokes * 100) & " %"
 
