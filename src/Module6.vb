@@ -5,9 +5,10 @@ Module Module6
     Dim conn As System.Data.OleDb.OleDbConnection
     Dim cmd As System.Data.OleDb.OleDbCommand
     ''' <summary>
-    ''' Every routine in this module shares these arrays. relation_key, tingtang, bigbang and
-    ''' small_bigbang overwrite the same entries, so unicode_conversion depends on which of them ran
-    ''' last. The bounds are upper indices, so (25) holds 26 entries and (23) holds 24.
+    ''' Every routine in this module shares these arrays. relation_key, count_key_units,
+    ''' text_to_keys and first_unit_size overwrite the same entries, so unicode_conversion depends
+    ''' on which of them ran last. The bounds are upper indices, so (25) holds 26 entries and (23)
+    ''' holds 24.
     ''' </summary>
     Dim struct_array_big_bang(25) As char_big_bang
     ''' <summary>
@@ -22,10 +23,11 @@ Module Module6
 
     ''' <summary>
     ''' Fills the shared tables in the layout unicode_conversion reads: four two-code pairs and 26
-    ''' three-code sequences, each mapped to one key code. tingtang, bigbang and small_bigbang load
-    ''' the same 26 three-code entries in another order. Their two-code table differs: they put
-    ''' 2332, 2381 to 84 and 2354, 2381 to 89 where this routine has 2367, 8205 to 102. After any of
-    ''' those runs, key code 102 is in neither table until this routine runs again.
+    ''' three-code sequences, each mapped to one key code. count_key_units, text_to_keys and
+    ''' first_unit_size load the same 26 three-code entries in another order. Their two-code table
+    ''' differs: they put 2332, 2381 to 84 and 2354, 2381 to 89 where this routine has 2367, 8205 to
+    ''' 102. After any of those runs, key code 102 is in neither table until this routine runs
+    ''' again.
     ''' </summary>
     Sub relation_key()
         ' Two-code entries hold first_int then second_int in text order. 2381 is U+094D virama and
@@ -187,19 +189,19 @@ Module Module6
     ''' returns two or three code points for a table hit and five for 123. Otherwise it returns the
     ''' single character built from ascii_array.
     ''' </summary>
-    Public Function unicode_conversion(ByVal big As Integer) As String
-        Dim chck, i, l As Integer
+    Public Function unicode_conversion(ByVal key_code As Integer) As String
+        Dim char_code, i, l As Integer
         Dim large_str As String
-        Dim fine As Boolean
-        fine = True
+        Dim not_found As Boolean
+        not_found = True
         large_str = ""
-        chck = 0
-        ' Key code 123 is {, which bigbang writes for the five-code sequence 2325, 2381, 2359,
+        char_code = 0
+        ' Key code 123 is {, which text_to_keys writes for the five-code sequence 2325, 2381, 2359,
         ' 2381, 8205. It is handled here because the tables hold only two- and three-code entries.
         ' The table loops still run afterwards and would replace this result on a match.
-        If big = 123 Then
+        If key_code = 123 Then
             large_str = "क्ष्" & ChrW(8205)
-            fine = False
+            not_found = False
         End If
 
 
@@ -207,13 +209,13 @@ Module Module6
         ' returns two U+0000 characters.
         For i = 0 To two_big_bang.Length - 1
 
-            If big = two_big_bang(i).char_output Then
+            If key_code = two_big_bang(i).char_output Then
                 large_str = ChrW(two_big_bang(i).first_int) & ChrW(two_big_bang(i).second_int)
-                fine = False
-                ' This leaves only the first loop; the three-code loop below still runs, and a
-                ' match there replaces large_str. In the layout that bigbang loads, key codes 84
-                ' and 89 sit in both tables, so the three-code form (consonant, virama, joiner) is
-                ' what comes back for them.
+                not_found = False
+                ' This leaves only the first loop; the three-code loop below still runs, and a match
+                ' there replaces large_str. In the layout that text_to_keys loads, key codes 84 and
+                ' 89 sit in both tables, so the three-code form (consonant, virama, joiner) is what
+                ' comes back for them.
                 GoTo 101
             End If
 
@@ -221,19 +223,19 @@ Module Module6
 101:
 
         For l = 0 To struct_array_big_bang.Length - 1
-            If big = struct_array_big_bang(l).char_output Then
+            If key_code = struct_array_big_bang(l).char_output Then
                 large_str = ChrW(struct_array_big_bang(l).first_int) & ChrW(struct_array_big_bang(l).second_int) & ChrW(struct_array_big_bang(l).third_int)
-                fine = False
+                not_found = False
                 GoTo 102
             End If
 
         Next
 102:
 
-        ' fine is still True only when no table entry matched and big was not 123.
-        If fine = True Then
-            chck = ascii_array(big)
-            large_str = ChrW(chck)
+        ' not_found is still True only when no table entry matched and key_code was not 123.
+        If not_found = True Then
+            char_code = ascii_array(key_code)
+            large_str = ChrW(char_code)
 
         End If
 
@@ -242,11 +244,11 @@ Module Module6
 
     End Function
     ''' <summary>
-    ''' Counts the units bigbang would produce from big. Each matched sequence or leftover code
-    ''' point adds one to d2, using the same scan and the same matching order as bigbang. An empty
-    ''' big returns 0.
+    ''' Counts the units text_to_keys would produce from big. Each matched sequence or leftover code
+    ''' point adds one to d2, using the same scan and the same matching order as text_to_keys. An
+    ''' empty big returns 0.
     ''' </summary>
-    Public Function tingtang(ByVal big As String) As Integer
+    Public Function count_key_units(ByVal big As String) As Integer
         Dim str As String
         Dim d, d2 As Integer
         unicode_to_ascii()
@@ -505,8 +507,8 @@ Module Module6
 
 
                 ' Every branch adds exactly one. Each leftover code point therefore counts as one
-                ' unit, whatever number of key codes bigbang writes for it; small_bigbang reports
-                ' those per-character key counts.
+                ' unit, whatever number of key codes text_to_keys writes for it; first_unit_size
+                ' reports those per-character key counts.
                 If (AscW(big.Substring(i, 1)) = 2379) Then
                     d2 = d2 + 1
 
@@ -577,7 +579,7 @@ Module Module6
     ''' 2325, 2381, 2359, then the three-code table, then the two-code table, then one code point.
     ''' An empty big returns an empty string.
     ''' </summary>
-    Public Function bigbang(ByVal big As String) As String
+    Public Function text_to_keys(ByVal big As String) As String
         Dim str As String
         Dim d As Integer
         unicode_to_ascii()
@@ -586,8 +588,8 @@ Module Module6
 
         Dim tw, str_3 As Boolean
         Dim i, i_3, i_4 As Integer
-        ' The tables are reloaded in the same layout as in tingtang, so both functions split the
-        ' text into the same units whatever ran before.
+        ' The tables are reloaded in the same layout as in count_key_units, so both functions split
+        ' the text into the same units whatever ran before.
         two_big_bang(0).first_int = 2381
         two_big_bang(0).second_int = 2352
         two_big_bang(0).char_output = 122
@@ -738,7 +740,8 @@ Module Module6
         struct_array_big_bang(25).third_int = 8205
         struct_array_big_bang(25).char_output = 39
 
-        ' As in tingtang, i moves past the code points each match consumed, and Next adds one.
+        ' As in count_key_units, i moves past the code points each match consumed, and Next adds
+        ' one.
         For i = 0 To big.Length - 1
 
             If big.Length - 1 >= i + 4 Then
@@ -1034,7 +1037,7 @@ Module Module6
     ''' starting with 2323 gives 1-3. Only the first unit is examined, and big must hold at least
     ''' one code point.
     ''' </summary>
-    Public Function small_bigbang(ByVal big As String) As String
+    Public Function first_unit_size(ByVal big As String) As String
 
         Dim str As String
         Dim d As Integer
@@ -1205,7 +1208,7 @@ Module Module6
 
             If ((AscW(big.Substring(c, 1)) = 2325) And (AscW(big.Substring(c + 1, 1)) = 2381) And (AscW(big.Substring(c + 2, 1)) = 2359) And (AscW(big.Substring(c + 3, 1)) = 2381) And (AscW(big.Substring(c + 4, 1)) = 8205)) Then
                 c = c + 4
-                ' The five-code sequence counts as one key, matching the single { that bigbang
+                ' The five-code sequence counts as one key, matching the single { that text_to_keys
                 ' writes for it.
                 str = 5 & "-" & 1
                 str_3 = True
@@ -1214,12 +1217,12 @@ Module Module6
         End If
 
         ' Once a longer form has matched, str_3 skips the remaining checks, so the longest form
-        ' wins here as it does in bigbang.
+        ' wins here as it does in text_to_keys.
         If (big.Length - 1 >= c + 2) And (str_3 = False) Then
 
             If ((AscW(big.Substring(c, 1)) = 2325) And (AscW(big.Substring(c + 1, 1)) = 2381) And (AscW(big.Substring(c + 2, 1)) = 2359)) Then
                 c = c + 2
-                ' Without the trailing virama and joiner, bigbang writes two keys, { then k.
+                ' Without the trailing virama and joiner, text_to_keys writes two keys, { then k.
                 str = 3 & "-" & 2
                 str_3 = True
             End If
@@ -1270,8 +1273,8 @@ Module Module6
         ' ArgumentOutOfRangeException.
         d = unicode_array(AscW(big.Substring(c, 1)))
 
-        ' For a single code point, the second number equals how many key codes bigbang appends for
-        ' it. Example: 1-3 for 2393, whose branch there writes three keys. Only the last
+        ' For a single code point, the second number equals how many key codes text_to_keys appends
+        ' for it. Example: 1-3 for 2393, whose branch there writes three keys. Only the last
         ' assignment to str in each branch reaches the result.
         If str_3 = False Then
 
@@ -1456,7 +1459,7 @@ Module Module6
     ''' converters, it does not call unicode_to_ascii first, and it matches its own list of
     ''' sequences instead of the shared tables. big must not be empty.
     ''' </summary>
-    Public Function smallbang(ByVal big As String) As String
+    Public Function first_unit_key(ByVal big As String) As String
         Dim str As String
         Dim i As Integer
         Dim d, j As Integer

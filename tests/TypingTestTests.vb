@@ -190,10 +190,10 @@ Public Class TypingTestTests
     End Sub
 
     <Fact>
-    Sub Conjuncts_count_and_convert_as_bigbang_writes_them()
-        Assert.Equal("5-1", small_bigbang("क्ष्" & ChrW(8205)))
-        Assert.Equal("3-2", small_bigbang("क्ष"))
-        Assert.Equal("{-5", smallbang("क्ष्" & ChrW(8205)))
-        Assert.Equal("/-3", smallbang("ध्" & ChrW(8205)))
+    Sub Conjuncts_count_and_convert_as_text_to_keys_writes_them()
+        Assert.Equal("5-1", first_unit_size("क्ष्" & ChrW(8205)))
+        Assert.Equal("3-2", first_unit_size("क्ष"))
+        Assert.Equal("{-5", first_unit_key("क्ष्" & ChrW(8205)))
+        Assert.Equal("/-3", first_unit_key("ध्" & ChrW(8205)))
     End Sub
 End Class
