@@ -4,9 +4,6 @@ Imports System.Management
 Partial Public Class XTypingTest_Form3
     Inherits System.Windows.Forms.Form
 
-#Region "Declartion of variables for global scope"
-#End Region
-
     ''' <summary>
     ''' Handles every key typed into RichTextBox2. Each layout branch may rewrite the typed text or
     ''' cancel the key, and the shared part then scores a word whenever a space closes it.
